@@ -179,7 +179,7 @@ Partial Public Class frmMain
             If FilterApply = True Then
                 ' The filter runs on a worker thread while the progress form is shown modally.
                 ' ShowDialog returns only when that form is closed.
-                Dim t0 As Thread = New Thread(AddressOf ApplyFilter)
+                Dim t0 As Thread = New Thread(Sub() NumberFilter(lstPhoneList, 1, strDigit, strStart, strEnd, strContain, RstrDigit, RstrStart, RstrEnd, RstrContain))
                 t0.Start()
                 frmpro.Width = 275
                 frmpro.Height = 114
@@ -192,7 +192,7 @@ Partial Public Class frmMain
 
             ' This is not an Else, so an apply pass and a remove pass can both run, in that order.
             If FilterRemove = True Then
-                Dim t1 As Thread = New Thread(AddressOf Remove_Filter)
+                Dim t1 As Thread = New Thread(AddressOf removeNumFilter)
                 t1.Start()
                 frmpro.Width = 275
                 frmpro.Height = 114

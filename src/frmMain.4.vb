@@ -413,7 +413,7 @@ Partial Public Class frmMain
                     ' The worker thread reads matches from this shared field, so it must be set
                     ' before the thread starts.
                     matchs = matchsEmails
-                    Dim thread_Email As New System.Threading.Thread(AddressOf addEmailToList)
+                    Dim thread_Email As New System.Threading.Thread(AddressOf addItem)
                     thread_Email.Start(lstEmailList)
                     ' Waits with DoEvents so the form keeps repainting. The email thread always
                     ' ends before matchs is overwritten with the phone matches.
@@ -458,7 +458,7 @@ Partial Public Class frmMain
             matchs = _matchslp
             selectTabsPage(TabControl2, 1)
 
-            Dim thread_Number As New System.Threading.Thread(AddressOf addPhoneToList)
+            Dim thread_Number As New System.Threading.Thread(AddressOf addItem)
             thread_Number.Start(lstPhoneList)
             While thread_Number.IsAlive
                 Application.DoEvents()

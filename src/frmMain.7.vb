@@ -8,6 +8,53 @@ Partial Public Class frmMain
 
 
 #Region "Extract Files"
+    ''' <summary>
+    ''' All text of the open document is gathered into WordP and passed to extractEmails once: the
+    ''' main text, then each ticked part. Each part is prefixed with a space so it cannot run into
+    ''' the text before it.
+    ''' </summary>
+    Private Sub countWordFiles()
+        With oWord.ActiveDocument
+            WordP = .Content.Text
+            If chkComment.Checked = True Then
+                For n As Integer = 1 To .Comments.Count
+                    WordP = WordP & " " & .Comments(n).Range.Text
+                Next
+            End If
+            If chkFootNote.Checked = True Then
+                For n As Integer = 1 To .Footnotes.Count
+                    WordP = WordP & " " & .Footnotes(n).Range.Text
+                Next
+            End If
+            If chkEndNote.Checked = True Then
+                For n As Integer = 1 To .Endnotes.Count
+                    WordP = WordP & " " & .Endnotes(n).Range.Text
+                Next
+            End If
+            For sec As Integer = 1 To .Sections.Count
+                If chkHeader.Checked = True Then
+                    For n As Integer = 1 To .Sections(sec).Headers.Count
+                        WordP = WordP & " " & .Sections(sec).Headers(n).Range.Text
+                    Next
+                End If
+                If chkFooter.Checked = True Then
+                    For n As Integer = 1 To .Sections(sec).Footers.Count
+                        WordP = WordP & " " & .Sections(sec).Footers(n).Range.Text
+                    Next
+                End If
+            Next
+            If chkTextFrame.Checked = True Then
+                For n As Integer = 1 To .Shapes.Count
+                    If .Shapes(n).TextFrame.HasText Then WordP = WordP & " " & .Shapes(n).TextFrame.TextRange.Text
+                Next
+            End If
+        End With
+
+        SetText(lstFiles, G_Lvi.SubItems(3), "Searching Document...")
+
+        extractEmails(WordP)
+    End Sub
+
     Private Sub countExcelFiles()
         Dim x As Integer
         Dim tmpFolder As String

@@ -546,7 +546,6 @@ Partial Public Class frmMain
         Dim thread As New Threading.Thread(AddressOf asd)
         thread.Start()
     End Sub
-    Private Delegate Sub addlstemails(ByVal des_ctrl As Object, ByVal i As Integer, ByVal email As String)
     ''' <summary>
     ''' Calls from other threads are re-invoked on the form's thread with the same arguments.
     ''' </summary>

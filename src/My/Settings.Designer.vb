@@ -43,6 +43,24 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("pages/help.html")>  _
+        Public ReadOnly Property HelpUrl() As String
+            Get
+                Return CType(Me("HelpUrl"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("pages/buy.html")>  _
+        Public ReadOnly Property BuyUrl() As String
+            Get
+                Return CType(Me("BuyUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
