@@ -254,6 +254,7 @@ Partial Public Class frmMain
                 progOption = True
                 uptodate()
             Else
+                progOption = False
                 showProgressForm()
 
             End If

@@ -76,6 +76,7 @@ Partial Public Class frmMain
             If strFileNames.Length > 0 Then
                 totalFiles = strFileNames.Length
                 Dim thread1 As New System.Threading.Thread(AddressOf loadFilesToList)
+                progOption = False
                 thread1.Start()
                 showProgressForm()
 
@@ -248,6 +249,7 @@ Partial Public Class frmMain
         CountOfEmail = 0
         FileToProcess = ""
         FileExtenstion = ""
+        NumOfRow = 0
         allEmailCount = 0
         AlldupEmailsCount = 0
         AllUniqueEmailLst = New Dictionary(Of String, String)
@@ -378,8 +380,8 @@ Partial Public Class frmMain
                 fLvi.SubItems(2).Text = "Emails not Found!"
             End If
             fLvi.BackColor = Color.Transparent
-            ' Counts the files handled since the last folder was added. It is reset in
-            ' AddFolderToList.
+            ' Counts the files handled in this run, so it picks the row that the totals of the
+            ' next file go to. It is reset at the start of every run.
             NumOfRow = NumOfRow + 1
         Next
     End Sub
