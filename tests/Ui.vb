@@ -43,7 +43,14 @@ Public Module Ui
                      End Try
                      done.Set()
                  End Sub)
-        If Not done.Wait(TimeSpan.FromSeconds(90)) Then Throw New TimeoutException("The job did not end; dialogs shown: " & String.Join(" | ", Shown))
+        If Not done.Wait(TimeSpan.FromSeconds(90)) Then
+            ' Closes what is left open, so that the next test finds the forms' thread free.
+            For Each window In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                window.BeginInvoke(New Action(AddressOf window.Close))
+            Next
+            done.Wait(TimeSpan.FromSeconds(10))
+            Throw New TimeoutException("The job did not end; dialogs shown: " & String.Join(" | ", Shown))
+        End If
         WhileProgress = Nothing
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
         SyncLock Replies
