@@ -15,10 +15,12 @@ Public Module GlobalClass
     End Sub
 
     ''' <summary>
-    ''' Opens the page in the default browser. A relative address names a page beside the program.
+    ''' Opens the page in the default browser, through xdg-open where the system is not Windows. A
+    ''' relative address names a page beside the program.
     ''' </summary>
     Private Sub OpenPage(ByVal address As String)
-        Process.Start(New Uri(New Uri(AppDomain.CurrentDomain.BaseDirectory), address).AbsoluteUri)
+        Dim page = New Uri(New Uri(AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c) & "/"), address).AbsoluteUri
+        If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", page) Else Process.Start(page)
     End Sub
 
     ''' <summary>

@@ -169,7 +169,7 @@ Public Module Ui
         Return Sub(f)
                    Dim dialog = DialogOf(f)
                    Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
-                   CType(field("fileNameComboBox"), ComboBox).Text = String.Join(" ", paths.Select(Function(p) """" & p & """"))
+                   CType(field("fileNameComboBox"), ComboBox).Text = If(paths.Length = 1, paths(0), String.Join(" ", paths.Select(Function(p) """" & p & """")))
                    CType(field("openSaveButton"), Button).PerformClick()
                End Sub
     End Function
@@ -195,12 +195,12 @@ Public Module Ui
     End Function
 
     ''' <summary>A new main window, made and loaded as the program's start makes it.</summary>
-    Public Function StartProgram() As frmMain
+    Public Function StartProgram(Optional ByVal registered As Boolean = False) As frmMain
         Dim forms = Global.Email_Extractor_Files_5.My.MyProject.Forms
         For Each form In forms.GetType().GetProperties().Where(Function(p) p.CanWrite)
             form.SetValue(forms, Nothing)
         Next
-        GlobalVariables.IsRegistered = False
+        GlobalVariables.IsRegistered = registered
         frmSearch_load.dir = ""
         Dim app As New Global.Email_Extractor_Files_5.My.MyApplication
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
