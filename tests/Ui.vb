@@ -114,14 +114,13 @@ Public Module Ui
 
     ''' <summary>Notes a progress window the first time it is seen open, and polls WhileProgress.</summary>
     Private Sub Progress(ByVal window As Form)
-        If Not window.Visible Then Return
         If Answered.Add(window) Then
             AddHandler window.VisibleChanged, AddressOf Hidden
             SyncLock Replies
                 Shown.Add(window.Text)
             End SyncLock
         End If
-        If WhileProgress IsNot Nothing AndAlso WhileProgress(window) Then WhileProgress = Nothing
+        If WhileProgress IsNot Nothing AndAlso window.Visible AndAlso WhileProgress(window) Then WhileProgress = Nothing
     End Sub
 
     ''' <summary>Sees each message of the forms' thread, so even a progress window that closes at once is noted.</summary>
