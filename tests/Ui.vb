@@ -14,6 +14,8 @@ Public Module Ui
     Private ReadOnly Replies As New Queue(Of Action(Of Form))
     Private ReadOnly Answered As New HashSet(Of Form)
     Private ReadOnly FirstSeen As New Dictionary(Of Form, Date)
+    Private ReadOnly Noted As New HashSet(Of Form)
+    Private Program As frmMain
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private uiThread As Thread
 
@@ -131,6 +133,12 @@ Public Module Ui
             For Each window In Application.OpenForms.Cast(Of Form)().ToList()
                 If TypeOf window Is frmprocessing OrElse TypeOf window Is frmProcess Then Progress(window)
             Next
+            ' The main window's own progress fields, as a window may close before it is listed open.
+            If Program Is Nothing Then Return False
+            For Each name In {"frmP", "frmpro"}
+                Dim window = CType(GetType(frmMain).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Program), Form)
+                If window IsNot Nothing AndAlso window.IsHandleCreated AndAlso Noted.Add(window) Then Progress(window)
+            Next
             Return False
         End Function
     End Class
@@ -205,6 +213,7 @@ Public Module Ui
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
         GetType(Global.Email_Extractor_Files_5.My.MyApplication).GetMethod("OnCreateMainForm", flags).Invoke(app, Nothing)
         Dim main = CType(GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetProperty("MainForm", flags Or BindingFlags.Public).GetValue(app), frmMain)
+        Program = main
         main.Show()
         Settle()
         Return main
