@@ -75,6 +75,22 @@ Public Class AccountTests
         Assert.Equal(2, main.lstEmailList.Items.Count)
     End Sub
 
+    <Fact>
+    Public Sub ARegisteredCopySavesBothListsBeforeANewBatchOfFiles()
+        Dim emails = Path.Combine(samples.Folder, "emails.txt")
+        Dim numbers = Path.Combine(samples.Folder, "numbers.txt")
+        Dim more = samples.Text("more.txt", "new@example.com")
+        Ui.Run(Sub()
+                   StartExtracted(registered:=True)
+                   Click(main, "btnAddFiles")
+               End Sub, Listing(), Ui.Press(DialogResult.Yes), Ui.ChooseFiles(emails), Ui.Press(DialogResult.OK),
+                        Ui.Press(DialogResult.Yes), Ui.ChooseFiles(numbers), Ui.Press(DialogResult.OK), Ui.ChooseFiles(more))
+        Assert.Equal({"1 , ann@alpha.com", "2 , bob@beta.org"}, File.ReadAllLines(emails))
+        Assert.Equal({"1 , 0800 123 4567"}, File.ReadAllLines(numbers))
+        Assert.Equal({"ann@alpha.com", "bob@beta.org", "new@example.com"}, Column(main.lstEmailList, 1))
+        Assert.Contains("Do You Want To Save Your Extracted Numbers", Ui.Shown)
+    End Sub
+
     <Theory>
     <InlineData("mnuRegister")>
     <InlineData("tlsActivate")>
