@@ -241,7 +241,7 @@ Partial Public Class frmMain
         End If
 
         If strFileNames.Length > 0 Then
-            totalFiles = strFileNames.Length
+            totalFiles = lstFiles.Items.Count + strFileNames.Length
 
             tThread = New Thread(AddressOf loadFilesToList)
             ' STA is set before Start, because apartment state cannot be changed once the thread
@@ -284,7 +284,7 @@ Partial Public Class frmMain
     End Sub
     ''' <summary>
     ''' ShowDialog blocks here until the worker closes frmP through CloseMe. Maximum equals the
-    ''' number of selected files.
+    ''' number of files listed once the selected ones are added.
     ''' </summary>
     Public Sub showProgressForm()
         Try

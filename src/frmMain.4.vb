@@ -74,7 +74,7 @@ Partial Public Class frmMain
             Application.DoEvents()
 
             If strFileNames.Length > 0 Then
-                totalFiles = strFileNames.Length
+                totalFiles = lstFiles.Items.Count + strFileNames.Length
                 Dim thread1 As New System.Threading.Thread(AddressOf loadFilesToList)
                 progOption = False
                 thread1.Start()

@@ -63,6 +63,19 @@ Public Class ExtractionTests
     End Sub
 
     <Fact>
+    Public Sub AddingFilesAgainWithAutoExtractReadsEveryListedFile()
+        Dim more = {samples.Text("c.txt", "new@example.com"), samples.Text("d.txt", "last@example.com")}
+        Ui.Run(Sub()
+                   main = Ui.StartProgram()
+                   Click(main, "btnAddFiles")
+                   Click(main, "btnAddFiles")
+               End Sub, Ui.ChooseFiles(TwoTextFiles()), Ui.Press(DialogResult.No), Ui.Press(DialogResult.No), Ui.ChooseFiles(more))
+        Assert.Equal({"a.txt", "b.html", "c.txt", "d.txt"}, Column(main.lstFiles, 0))
+        Assert.Equal(Enumerable.Repeat("Done...", 4), Column(main.lstFiles, 3))
+        Assert.Equal({"Total Emails: 3", "Total Emails: 2", "Total Emails: 1", "Total Emails: 1"}, Column(main.lstFiles, 2))
+    End Sub
+
+    <Fact>
     Public Sub AutoRemoveDuplicatesListsEachAddressAndNumberOnceAcrossFiles()
         Dim files = TwoTextFiles().Concat({samples.Text("c.txt", "+44 20 7946 0958 sales@example.org")}).ToArray()
         Ui.Run(Sub()
