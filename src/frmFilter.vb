@@ -12,10 +12,13 @@ Public Class frmFilter
         notcontain = txtNotContains.Text
         check = True
         frmMain.flt_mail()
+        ' The progress window hid this dialog, which ends it on Windows but not under Mono.
+        If Not Me.Visible Then Me.Close()
     End Sub
 
     Private Sub btnRemoveFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoveFilter.Click
         frmMain.rmv()
+        If Not Me.Visible Then Me.Close()
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click

@@ -519,16 +519,17 @@ NextContainNot:
             lstList = lstPhoneList
         End If
         ' Each save runs on its own thread set to STA, because SaveFileDialog needs a
-        ' single-threaded apartment.
+        ' single-threaded apartment. The window is pumped until the save ends, as frmSave can
+        ' close only once the save's own dialogs have gone.
         If frmSave.csv_radio.Checked = True Then
             Dim csv As New Threading.Thread(AddressOf save_csv)
             csv.SetApartmentState(Threading.ApartmentState.STA)
             csv.Start()
             uptodate()
 
-            If csv.IsAlive = True Then
+            While csv.IsAlive = True
                 Application.DoEvents()
-            End If
+            End While
         End If
 
         If frmSave.nlv_radio.Checked = True Then
@@ -536,9 +537,9 @@ NextContainNot:
             sv.SetApartmentState(Threading.ApartmentState.STA)
             sv.Start()
             uptodate()
-            If sv.IsAlive = True Then
+            While sv.IsAlive = True
                 Application.DoEvents()
-            End If
+            End While
         End If
     End Sub
     Private Sub loadEmails(ByVal newChar As String, ByVal tempfilename As String)

@@ -51,6 +51,7 @@ Public Class AccountTests
                End Sub, Listing(), SaveAs(csv, withFileNames), Ui.ChooseFiles(target), Ui.Press(DialogResult.OK))
         Assert.Equal(expected.Split("|"c), File.ReadAllLines(target))
         Assert.Equal(message, Ui.Shown.Last())
+        Assert.True(main.Enabled, "The main window is left disabled")
     End Sub
 
     <Fact>

@@ -34,17 +34,21 @@ Public Class FilterTests
                End Sub, Listing(), FilterEmails("ALPHA gamma", ".org"))
         Assert.Equal({"ann@alpha.com", "dan@gamma.net"}, Column(main.lstEmailList, 1))
         Assert.Contains("Pocessing..", Ui.Shown)
+        Assert.True(main.Enabled, "The main window is left disabled")
     End Sub
 
     <Fact>
-    Public Sub RemoveFilterBringsEveryAddressBackAndEmptiesTheBoxes()
+    Public Sub RemoveFilterListsEveryAddressAndEmptiesTheBoxes()
         Ui.Run(Sub()
                    StartExtracted()
                    Click(main, "filter_button")
-                   Click(main, "filter_button")
-               End Sub, Listing(), FilterEmails("beta", ""), Ui.Use(Of frmFilter)(Sub(dialog) dialog.btnRemoveFilter.PerformClick()))
+               End Sub, Listing(), Ui.Use(Of frmFilter)(Sub(dialog)
+                                                            dialog.txtContains.Text = "beta"
+                                                            dialog.btnRemoveFilter.PerformClick()
+                                                        End Sub))
         Assert.Equal({"ann@alpha.com", "bob@beta.org", "cat@alpha.org", "dan@gamma.net"}, Column(main.lstEmailList, 1))
         Assert.Equal("", Global.Email_Extractor_Files_5.My.MyProject.Forms.frmFilter.txtContains.Text)
+        Assert.True(main.Enabled, "The main window is left disabled")
     End Sub
 
     ''' <summary>Fills the phone filter's boxes by name ("keep_t_startwith=+44") and applies them.</summary>
