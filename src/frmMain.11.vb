@@ -121,7 +121,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub ToolStripButton3_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton3.Click
 
-        Application.Exit()
+        Me.Close()
 
     End Sub
 

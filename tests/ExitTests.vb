@@ -9,7 +9,7 @@ Public Class ExitTests
             .UseShellExecute = False, .RedirectStandardOutput = True}
         Using program = Process.Start(start)
             Dim output = program.StandardOutput.ReadToEndAsync()
-            Assert.True(program.WaitForExit(60000), "The program did not end")
+            Assert.True(program.WaitForExit(15000), "The program did not end within 15 s")
             Assert.Contains(seen, output.Result)
             Assert.DoesNotContain("program returned", output.Result)
             Assert.NotEqual(0, program.ExitCode)
