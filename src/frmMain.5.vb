@@ -134,7 +134,7 @@ Partial Public Class frmMain
                         tmp.Item(lviCount).SubItems.Add(Path.GetFileName(FileToProcess))
                         lviCount += 1
                         uniqueEmails_perFile += 1
-                        lblUniqueEmails.Text = uniqueEmails_perFile
+                        Me.Invoke(New MethodInvoker(Sub() lblUniqueEmails.Text = uniqueEmails_perFile))
                     Else
                         dupEmails_perFile += 1
                         AlldupEmailsCount += 1
@@ -151,21 +151,25 @@ Partial Public Class frmMain
         ' batch, which may be empty.
         If lviCount <> 700 Then addPhoneLists(lstGetitems, tmp) : tmp.Clear() : lviCount = 0
 
-        lblFiles.Text = lstFiles.Items.Count
-        lblUniqueEmails.Text = AllUniqueEmailLst.Count
-        lblDuplicateEmails.Text = AlldupEmailsCount
+        ' This runs on a worker thread, and the counters are labels of the window, so they are
+        ' written on the window's thread.
+        Me.Invoke(New MethodInvoker(Sub()
+                                        lblFiles.Text = lstFiles.Items.Count
+                                        lblUniqueEmails.Text = AllUniqueEmailLst.Count
+                                        lblDuplicateEmails.Text = AlldupEmailsCount
 
-        If lstGetitems.Name = "lstPhoneList" Then
-            If chkRemDups.Checked Then
-                lblTotalNumbers.Text = UniqueNumbersList.Count
-            Else
-                lblTotalNumbers.Text = AllNumbersList.Count
-            End If
-        Else
-            lblTotalEmails.Text = AllEmailLst.Count
-            lblUniqueEmails.Text = AllUniqueEmailLst.Count
-            lblDuplicateEmails.Text = AlldupEmailsCount
-        End If
+                                        If lstGetitems.Name = "lstPhoneList" Then
+                                            If chkRemDups.Checked Then
+                                                lblTotalNumbers.Text = UniqueNumbersList.Count
+                                            Else
+                                                lblTotalNumbers.Text = AllNumbersList.Count
+                                            End If
+                                        Else
+                                            lblTotalEmails.Text = AllEmailLst.Count
+                                            lblUniqueEmails.Text = AllUniqueEmailLst.Count
+                                            lblDuplicateEmails.Text = AlldupEmailsCount
+                                        End If
+                                    End Sub))
 
         If lstGetitems.Name = "lstPhoneList" Then
             ' Phone results go to column 4 of lstFiles, email results to column 2.

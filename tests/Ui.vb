@@ -130,6 +130,9 @@ Public Module Ui
         Implements IMessageFilter
 
         Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            ' Mono calls the filters from every thread's message loop, such as a save dialog's own
+            ' thread; only the forms' thread may look at the forms and the harness's sets.
+            If Thread.CurrentThread IsNot uiThread Then Return False
             For Each window In Application.OpenForms.Cast(Of Form)().ToList()
                 If TypeOf window Is frmprocessing OrElse TypeOf window Is frmProcess Then Progress(window)
             Next
