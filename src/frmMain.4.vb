@@ -417,10 +417,11 @@ Partial Public Class frmMain
                     matchs = matchsEmails
                     Dim thread_Email As New System.Threading.Thread(AddressOf addItem)
                     thread_Email.Start(lstEmailList)
-                    ' Waits with DoEvents so the form keeps repainting. The email thread always
-                    ' ends before matchs is overwritten with the phone matches.
+                    ' On the window's thread this waits with DoEvents so the form keeps repainting;
+                    ' the worker's thread joins, as only the window's thread may pump its messages.
+                    ' The email thread always ends before matchs is overwritten with the phone matches.
                     While thread_Email.IsAlive
-                        Application.DoEvents()
+                        If InvokeRequired Then thread_Email.Join() Else Application.DoEvents()
                     End While
                 End If
 
@@ -463,7 +464,7 @@ Partial Public Class frmMain
             Dim thread_Number As New System.Threading.Thread(AddressOf addItem)
             thread_Number.Start(lstPhoneList)
             While thread_Number.IsAlive
-                Application.DoEvents()
+                If InvokeRequired Then thread_Number.Join() Else Application.DoEvents()
             End While
 
         Catch ex As Exception

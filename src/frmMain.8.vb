@@ -94,9 +94,6 @@ Partial Public Class frmMain
             ' Pages are read in chunks of at most 100: with 250 pages the ranges are 1-100,
             ' 101-200 and 201-250, and the loop ends once the counter reaches totalPages.
             While (pageCounter < totalPages)
-                ' Pumps pending window messages between chunks so the form keeps repainting during
-                ' long documents.
-                Application.DoEvents()
                 pageCounter = pageCounter + 1
                 oPDF.setStartPage(pageCounter)
                 If pageCounter + 100 <= totalPages Then

@@ -63,6 +63,18 @@ Public Class ExtractionTests
     End Sub
 
     <Fact>
+    Public Sub PdfAndOfficeFilesWhoseEmailsScrollTheListAreAllRead()
+        Dim files = Enumerable.Range(1, 4).Select(Function(n) samples.Pdf(n & ".pdf", "a" & n & "@example.com b" & n & "@example.com", "c" & n & "@example.com d" & n & "@example.com")).
+            Concat({samples.Docx("e.docx", "body@example.com", "", "", "", "", "", "box@example.com"), samples.Pptx("f.pptx", "slide@example.com", "table@example.com", "")}).ToArray()
+        Ui.Run(Sub()
+                   main = Ui.StartProgram()
+                   Click(main, "btnAddFiles")
+               End Sub, Ui.ChooseFiles(files))
+        Assert.Equal(Enumerable.Repeat("Done...", 6), Column(main.lstFiles, 3))
+        Assert.Equal(20, main.lstEmailList.Items.Count)
+    End Sub
+
+    <Fact>
     Public Sub AddingFilesAgainWithAutoExtractReadsEveryListedFile()
         Dim more = {samples.Text("c.txt", "new@example.com"), samples.Text("d.txt", "last@example.com")}
         Ui.Run(Sub()

@@ -18,9 +18,11 @@ Public Module Ui
     Private Program As frmMain
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private uiThread As Thread
+    Private Hung As ManualResetEventSlim
 
     ''' <summary>Runs the job on the forms' thread, answering its dialogs with the replies given.</summary>
     Public Sub Run(ByVal job As Action, ByVal ParamArray replyList As Action(Of Form)())
+        If Hung IsNot Nothing AndAlso Not Hung.IsSet Then Throw New TimeoutException("The forms' thread is still held by an earlier job that did not end")
         If uiThread Is Nothing Then
             uiThread = New Thread(AddressOf Pump)
             uiThread.SetApartmentState(ApartmentState.STA)
@@ -50,7 +52,7 @@ Public Module Ui
             For Each window In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
                 window.BeginInvoke(New Action(AddressOf window.Close))
             Next
-            done.Wait(TimeSpan.FromSeconds(10))
+            If Not done.Wait(TimeSpan.FromSeconds(10)) Then Hung = done
             Throw New TimeoutException("The job did not end; dialogs shown: " & String.Join(" | ", Shown))
         End If
         WhileProgress = Nothing
