@@ -419,7 +419,8 @@ Partial Public Class frmMain
                     thread_Email.Start(lstEmailList)
                     ' On the window's thread this waits with DoEvents so the form keeps repainting;
                     ' the worker's thread joins, as only the window's thread may pump its messages.
-                    ' The email thread always ends before matchs is overwritten with the phone matches.
+                    ' The email thread always ends before matchs is overwritten with the phone
+                    ' matches.
                     While thread_Email.IsAlive
                         If InvokeRequired Then thread_Email.Join() Else Application.DoEvents()
                     End While
