@@ -490,9 +490,7 @@ NextContainNot:
 
 
             For item_count = 0 To lstList.Items.Count - 1
-                If lstList.InvokeRequired Then
-                    lstList.Invoke(New MethodInvoker(AddressOf storstring))
-                End If
+                lstList.Invoke(New MethodInvoker(AddressOf storstring))
             Next
             sw.Close()
             lstList.Invoke(New MethodInvoker(AddressOf close_pro))
@@ -518,28 +516,15 @@ NextContainNot:
         Else
             lstList = lstPhoneList
         End If
-        ' Each save runs on its own thread set to STA, because SaveFileDialog needs a
-        ' single-threaded apartment. The window is pumped until the save ends, as frmSave can
-        ' close only once the save's own dialogs have gone.
+        ' Each save runs on the window's thread, as the save dialog does: a dialog on a thread of
+        ' its own lays out and draws text while the window does, and under Mono that corrupts the
+        ' heap, since the text engine is shared by every thread. frmSave closes after the save.
         If frmSave.csv_radio.Checked = True Then
-            Dim csv As New Threading.Thread(AddressOf save_csv)
-            csv.SetApartmentState(Threading.ApartmentState.STA)
-            csv.Start()
-            uptodate()
-
-            While csv.IsAlive = True
-                Application.DoEvents()
-            End While
+            save_csv()
         End If
 
         If frmSave.nlv_radio.Checked = True Then
-            Dim sv As New Threading.Thread(AddressOf save_txtNewLine)
-            sv.SetApartmentState(Threading.ApartmentState.STA)
-            sv.Start()
-            uptodate()
-            While sv.IsAlive = True
-                Application.DoEvents()
-            End While
+            save_txtNewLine()
         End If
     End Sub
     Private Sub loadEmails(ByVal newChar As String, ByVal tempfilename As String)

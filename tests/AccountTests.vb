@@ -44,11 +44,18 @@ Public Class AccountTests
     <InlineData(1, False, True, "1 , 0800 123 4567,contacts.txt", "Extracted Numbers are saved successfully")>
     Public Sub ARegisteredCopySavesTheShownList(ByVal tab As Integer, ByVal csv As Boolean, ByVal withFileNames As Boolean, ByVal expected As String, ByVal message As String)
         Dim target = Path.Combine(samples.Folder, "saved.csv")
+        Dim onTheWindowsThread As Boolean
         Ui.Run(Sub()
                    StartExtracted(registered:=True)
                    main.TabControl2.SelectedIndex = tab
                    Click(main, "Save_button")
-               End Sub, Listing(), SaveAs(csv, withFileNames), Ui.ChooseFiles(target), Ui.Press(DialogResult.OK))
+               End Sub, Listing(), SaveAs(csv, withFileNames), Sub(f)
+                                                                   onTheWindowsThread = Not main.InvokeRequired
+                                                                   Ui.ChooseFiles(target)(f)
+                                                               End Sub, Ui.Press(DialogResult.OK))
+        ' A save dialog on a thread of its own draws text while the window does, which under Mono
+        ' corrupts the heap and, runs later, ends the whole process.
+        Assert.True(onTheWindowsThread, "The save dialog is shown on a thread of its own")
         Assert.Equal(expected.Split("|"c), File.ReadAllLines(target))
         Assert.Equal(message, Ui.Shown.Last())
         Assert.True(main.Enabled, "The main window is left disabled")
