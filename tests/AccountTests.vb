@@ -54,7 +54,7 @@ Public Class AccountTests
                                                                    Ui.ChooseFiles(target)(f)
                                                                End Sub, Ui.Press(DialogResult.OK))
         ' A save dialog on a thread of its own draws text while the window does, which under Mono
-        ' corrupts the heap and, runs later, ends the whole process.
+        ' corrupts the heap, and the process ends later in the run.
         Assert.True(onTheWindowsThread, "The save dialog is shown on a thread of its own")
         Assert.Equal(expected.Split("|"c), File.ReadAllLines(target))
         Assert.Equal(message, Ui.Shown.Last())
