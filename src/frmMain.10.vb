@@ -195,6 +195,7 @@ NextContainNot:
                 Exit Sub
             End If
             lstEmailList.Invoke(New MethodInvoker(AddressOf clear))
+            itemsCount = 0
             Dim strContainsAll As String = frmFilter.contain
             Dim strContainsNotAll As String = frmFilter.notcontain
             Dim sepa() As String = New String() {",", " ", vbCrLf, vbCr, vbLf}
@@ -206,12 +207,14 @@ NextContainNot:
             ' just before.
             For Each s In AllEmailLst
                 If IsValid(s, strContains, strContainsNot) = True Then
+                    lststr = s
                     lstEmailList.Invoke(New MethodInvoker(AddressOf add_eml))
                 End If
             Next
-            lblFilteredEmails.Text = lstEmailList.Items.Count
+            lstEmailList.Invoke(New MethodInvoker(Sub() lblFilteredEmails.Text = lstEmailList.Items.Count))
             lstEmailList.Invoke(New MethodInvoker(AddressOf close_pro))
         Catch ex As Exception
+            lstEmailList.Invoke(New MethodInvoker(AddressOf close_pro))
         End Try
 
     End Sub

@@ -25,7 +25,9 @@ Partial Public Class frmMain
             Dim lstRange As List(Of ListViewItem)
             rang = AllUniqueEmailLst.Count
             TempCount = rang
+            ' The collected list becomes the unique list, so a second run finds no duplicates.
             AllEmailLst.Clear()
+            AllEmailLst.AddRange(AllUniqueEmailLst.Keys)
             ' Rows go in batches of at most 650 per AddRange, with DoEvents between batches, so a
             ' large list doesn't freeze the window.
             If rang > 650 Then
@@ -207,6 +209,12 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub ApplyFilter()
+        ' The filter repaints lstPhoneList, so a call from a worker thread re-runs it on the list's
+        ' thread.
+        If lstPhoneList.InvokeRequired Then
+            lstPhoneList.Invoke(New MethodInvoker(AddressOf ApplyFilter))
+            Exit Sub
+        End If
         ' Any failing statement is skipped and execution carries on with the next one.
         On Error Resume Next
 

@@ -31,7 +31,8 @@ Partial Public Class frmMain
         counter = 0
 
         ' Only the drop rules copy the ListView text into EmailList. With no drop rule, EmailList
-        ' stays empty and each keep rule below goes through removeKeeps on the ListView instead.
+        ' stays empty and the first keep rule below goes through removeKeeps on the ListView
+        ' instead.
         If (RnumContain.Count <> 0) Or (RnumDigit.Count <> 0) Or (RnumEnd.Count <> 0) Or (RnumStart.Count <> 0) Then
             status = True
             For counter = 0 To lstNumber.Items.Count - 1
@@ -113,18 +114,21 @@ Partial Public Class frmMain
         End If
 
         If (NumDigit.Count <> 0) Or (NumContain.Count <> 0) Or (NumStart.Count <> 0) Or (NumEnd.Count <> 0) Then
+            ' EmailList holds what the drop rules left, even when they removed every number, or
+            ' what an earlier keep rule kept. Only when neither has run does a rule read the
+            ' ListView through removeKeeps, which fills EmailList.
+            Dim listed As Boolean = status
             status = True
-            ' If the drop rules removed every number, EmailList is empty and this rule falls back
-            ' to removeKeeps on the ListView.
-            If (EmailList.Count <> 0) Then
+            If (EmailList.Count <> 0) Or listed Then
                 If (NumDigit.Count <> 0) Then
                     For i As Integer = 0 To EmailList.Count - 1
                         Try
                             For j As Integer = 0 To NumDigit.Count - 1
-                                ' A number is removed when its length differs from a listed
-                                ' length. For example, with length 10, "5551234" (7 characters) is
-                                ' removed.
-                                If EmailList(i).Length <> NumDigit(j) Then
+                                ' A number is kept when its length is one of the listed lengths,
+                                ' and removed once the last one has not matched. For example, with
+                                ' length 10, "5551234" (7 characters) is removed.
+                                If EmailList(i).Length = NumDigit(j) Then Exit For
+                                If j = NumDigit.Count - 1 Then
                                     EmailList.RemoveAt(i)
                                     i -= 1
                                 End If
@@ -136,21 +140,26 @@ Partial Public Class frmMain
                 End If
             Else
                 If (NumDigit.Count <> 0) Then
+                    listed = True
                     For i As Integer = 0 To lstNumber.Items.Count - 1
                         For j As Integer = 0 To NumDigit.Count - 1
+                            ' A number that one value keeps is not added again for another.
+                            Dim kept As Integer = EmailList.Count
                             removeKeeps(lstNumber, i, NumDigit, j, EmailList, "Digit")
+                            If EmailList.Count > kept Then Exit For
                         Next
                     Next
                 End If
             End If
 
 
-            If (EmailList.Count <> 0) Then
+            If (EmailList.Count <> 0) Or listed Then
                 If (NumContain.Count <> 0) Then
                     For i As Integer = 0 To EmailList.Count - 1
                         Try
                             For j As Integer = 0 To NumContain.Count - 1
-                                If Not EmailList(i).Contains(NumContain(j)) Then
+                                If EmailList(i).Contains(NumContain(j)) Then Exit For
+                                If j = NumContain.Count - 1 Then
                                     EmailList.RemoveAt(i)
                                     i -= 1
                                 End If
@@ -162,20 +171,24 @@ Partial Public Class frmMain
                 End If
             Else
                 If (NumContain.Count <> 0) Then
+                    listed = True
                     For i As Integer = 0 To lstNumber.Items.Count - 1
                         For j As Integer = 0 To NumContain.Count - 1
+                            Dim kept As Integer = EmailList.Count
                             removeKeeps(lstNumber, i, NumContain, j, EmailList, "Contain")
+                            If EmailList.Count > kept Then Exit For
                         Next
                     Next
                 End If
             End If
 
-            If (EmailList.Count <> 0) Then
+            If (EmailList.Count <> 0) Or listed Then
                 If (NumStart.Count <> 0) Then
                     For i As Integer = 0 To EmailList.Count - 1
                         Try
                             For j As Integer = 0 To NumStart.Count - 1
-                                If Not EmailList(i).StartsWith(NumStart(j)) Then
+                                If EmailList(i).StartsWith(NumStart(j)) Then Exit For
+                                If j = NumStart.Count - 1 Then
                                     EmailList.RemoveAt(i)
                                     i -= 1
                                 End If
@@ -187,19 +200,23 @@ Partial Public Class frmMain
                 End If
             Else
                 If (NumStart.Count <> 0) Then
+                    listed = True
                     For i As Integer = 0 To lstNumber.Items.Count - 1
                         For j As Integer = 0 To NumStart.Count - 1
+                            Dim kept As Integer = EmailList.Count
                             removeKeeps(lstNumber, i, NumStart, j, EmailList, "startWith")
+                            If EmailList.Count > kept Then Exit For
                         Next
                     Next
                 End If
             End If
-            If (EmailList.Count <> 0) Then
+            If (EmailList.Count <> 0) Or listed Then
                 If (NumEnd.Count <> 0) Then
                     For i As Integer = 0 To EmailList.Count - 1
                         Try
                             For j As Integer = 0 To NumEnd.Count - 1
-                                If Not EmailList(i).EndsWith(NumEnd(j)) Then
+                                If EmailList(i).EndsWith(NumEnd(j)) Then Exit For
+                                If j = NumEnd.Count - 1 Then
                                     EmailList.RemoveAt(i)
                                     i -= 1
                                 End If
@@ -211,9 +228,12 @@ Partial Public Class frmMain
                 End If
             Else
                 If (NumEnd.Count <> 0) Then
+                    listed = True
                     For i As Integer = 0 To lstNumber.Items.Count - 1
                         For j As Integer = 0 To NumEnd.Count - 1
+                            Dim kept As Integer = EmailList.Count
                             removeKeeps(lstNumber, i, NumEnd, j, EmailList, "endWith")
+                            If EmailList.Count > kept Then Exit For
                         Next
                     Next
                 End If

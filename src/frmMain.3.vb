@@ -118,15 +118,17 @@ Partial Public Class frmMain
         End If
     End Sub
     Public Sub closefrm()
-        frmP = New frmProcess
-        frmpro = New frmprocessing
-        If frmP.Visible = True Then
+        ' The open windows are closed before fresh ones take their place. frmP is Nothing until
+        ' a progress window has been made.
+        If frmP IsNot Nothing AndAlso frmP.Visible = True Then
             frmP.Close()
             frmP.Dispose()
         End If
         If frmpro.Visible = True Then
             frmpro.Close()
         End If
+        frmP = New frmProcess
+        frmpro = New frmprocessing
     End Sub
     ''' <summary>
     ''' des_ctrl is typed Object, so Items, InvokeRequired and the subitem calls bind late at
@@ -247,14 +249,13 @@ Partial Public Class frmMain
             ' STA is set before Start, because apartment state cannot be changed once the thread
             ' is running.
             tThread.SetApartmentState(ApartmentState.STA)
-            tThread.Start()
             ' A single file uses uptodate instead of the modal progress form. progOption tells the
-            ' worker which window to close when it finishes.
+            ' worker which window to close when it finishes, so it is set before the worker starts.
+            progOption = (strFileNames.Length = 1)
+            tThread.Start()
             If strFileNames.Length = 1 Then
-                progOption = True
                 uptodate()
             Else
-                progOption = False
                 showProgressForm()
 
             End If
@@ -293,6 +294,8 @@ Partial Public Class frmMain
             frmP.pbFiles.Maximum = totalFiles
             frmP.lblStatusPro.Text = "Processing Files..."
             frmP.ShowDialog()
+            ' A window shown modally is only hidden when it closes, so it is disposed here.
+            frmP.Dispose()
         Catch ex As Exception
             frmP.Close()
 

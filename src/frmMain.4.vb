@@ -221,10 +221,13 @@ Partial Public Class frmMain
                 ReDim bytes(4)
                 filestream.Read(bytes, 0, 4)
 
-                ' And binds tighter than Or here, so each byte-order mark is tested as a whole: EF
-                ' BB BF, FF FE, FE FF or 00 00 FE FF. Any of these gives "Unicode". A file shorter
-                ' than four bytes leaves the unread slots at zero.
-                If bytes(0) = &HEF And bytes(1) = &HBB And bytes(2) = &HBF Or bytes(0) = &HFF And bytes(1) = &HFE Or bytes(0) = &HFE And bytes(1) = &HFF Or (bytes(0) = &H0 And bytes(1) = &H0 And bytes(2) = &HFE And bytes(3) = &HFF) Then
+                ' And binds tighter than Or here, so each byte-order mark is tested as a whole: FF
+                ' FE, FE FF or 00 00 FE FF. Any of these gives "Unicode". The UTF-8 mark EF BB BF
+                ' gives "UTF8", which the caller loads as plain text. A file shorter than four
+                ' bytes leaves the unread slots at zero.
+                If bytes(0) = &HEF And bytes(1) = &HBB And bytes(2) = &HBF Then
+                    EncodingDetected = "UTF8"
+                ElseIf bytes(0) = &HFF And bytes(1) = &HFE Or bytes(0) = &HFE And bytes(1) = &HFF Or (bytes(0) = &H0 And bytes(1) = &H0 And bytes(2) = &HFE And bytes(3) = &HFF) Then
                     EncodingDetected = "Unicode"
                 Else
                     EncodingDetected = "ASCII"

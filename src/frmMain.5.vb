@@ -124,7 +124,7 @@ Partial Public Class frmMain
                     End If
                 Else
                     AllEmailLst.Add(matchs(zCount).Value)
-                    AllEmails_perFile = 1
+                    AllEmails_perFile += 1
 
                     If AllUniqueEmailLst.ContainsKey(matchs(zCount).Value) = False Then
                         AllUniqueEmailLst.Add(matchs(zCount).Value, Path.GetFileName(FileToProcess))
@@ -253,10 +253,11 @@ Partial Public Class frmMain
             Call releaseObjects()
             oDoc = Nothing
         Catch ex As Exception
-            ' Any failure writes its message into column 3 of the current file's row and sets
-            ' errChk.
+            ' Any failure writes its message into column 3 of the current file's row, sets errChk
+            ' and releases the Word objects, as a success does.
             SetText(lstFiles, G_Lvi.SubItems(3), ex.Message)
             errChk = True
+            Call releaseObjects()
         End Try
 
     End Sub

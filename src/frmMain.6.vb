@@ -104,8 +104,8 @@ Partial Public Class frmMain
                         UniqueNumbersList.Add(strValue, Path.GetFileName(FileToProcess))
                         uniqueEmails_perFile += 1
                     Else
-                        dupEmails_perFile += 1
-                        AlldupEmailsCount += 1
+                        dupNumbersCount_perFile += 1
+                        AlldupNumbersCount += 1
                     End If
                     lastIndex += 1
                     lviArr.Add(New ListViewItem(CStr(lastIndex)))
@@ -278,10 +278,11 @@ Partial Public Class frmMain
             releaseObjects()
             Thread.CurrentThread.CurrentCulture = oldCulture
         Catch ex As Exception
-            ' Any failure is written to column 3 of the file's row and flagged in errChk. The
-            ' exception is not rethrown.
+            ' Any failure is written to column 3 of the file's row and flagged in errChk, and the
+            ' workbook and Excel are released as on success. The exception is not rethrown.
             SetText(lstFiles, G_Lvi.SubItems(3), ex.Message)
             errChk = True
+            releaseObjects()
             Thread.CurrentThread.CurrentCulture = oldCulture
         End Try
     End Sub

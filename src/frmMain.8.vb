@@ -54,7 +54,9 @@ Partial Public Class frmMain
                 oPub.ActiveWindow.Visible = False
             End If
 
+            ' Each page's text is gathered and searched on its own.
             For iPage = 1 To oPub.ActiveDocument.Pages.Count
+                WordP = ""
                 For Each Shpe In oPub.ActiveDocument.Pages(iPage).Shapes
                     If Shpe.Type = 1 Or Shpe.Type = 17 Then
                         WordP = WordP & " " & Shpe.TextFrame.TextRange.Text
@@ -102,11 +104,13 @@ Partial Public Class frmMain
                     pageCounter = totalPages
                 End If
                 oPDF.setEndPage(pageCounter)
-                ' A chunk whose text cannot be read does not stop the remaining chunks; only load
-                ' or page-count failures reach the outer handler and set errChk.
+                ' A chunk whose text cannot be read does not stop the remaining chunks, and is
+                ' searched as empty text; only load or page-count failures reach the outer handler
+                ' and set errChk.
                 Try
                     strEml = oPDF.getText(pDFDocument)
                 Catch ex As Exception
+                    strEml = ""
                 End Try
 
                 'Page count is here
@@ -119,6 +123,9 @@ Partial Public Class frmMain
         Catch ex As Exception
             SetText(lstFiles, G_Lvi.SubItems(3), ex.Message)
             errChk = True
+        Finally
+            ' The loaded document is closed once read, or after a failure.
+            If pDFDocument IsNot Nothing Then pDFDocument.close()
         End Try
     End Sub
 

@@ -6,58 +6,56 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Each Office application is quit, its COM wrapper released and a collection forced so that
-    ''' the out-of-process application can exit. The whole sequence is in one Try, so an exception
-    ''' from any step skips every application after it.
+    ''' the out-of-process application can exit. A step that fails is passed over, so every
+    ''' application is still quit and dropped.
     ''' </summary>
     Sub releaseObjects()
-        Try
+        On Error Resume Next
 
-            If oWord IsNot Nothing Then
-                ' Passing False to Word's Quit closes without saving changes to open documents.
-                oWord.Quit(False)
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(oWord)
-                oWord = Nothing
-                GC.Collect()
-                GC.WaitForPendingFinalizers()
-            End If
-            If oDocTemp IsNot Nothing Then
-                oDocTemp.Quit()
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(oDocTemp)
-                oDocTemp = Nothing
-                GC.Collect()
-                GC.WaitForPendingFinalizers()
-            End If
+        If oWord IsNot Nothing Then
+            ' Passing False to Word's Quit closes without saving changes to open documents.
+            oWord.Quit(False)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(oWord)
+            oWord = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+        End If
+        If oDocTemp IsNot Nothing Then
+            oDocTemp.Quit()
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(oDocTemp)
+            oDocTemp = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+        End If
 
-            If oPub IsNot Nothing Then
-                oPub.Quit()
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(oPub)
-                oPub = Nothing
-                GC.Collect()
-                GC.WaitForPendingFinalizers()
-            End If
-            If oExcel IsNot Nothing Then
-                ' This is an application-level Excel setting, so it is restored before quitting
-                ' rather than left as it was set during the scan.
-                oExcel.IgnoreRemoteRequests = False
-                oExcel.Quit()
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
-                oExcel = Nothing
-                GC.Collect()
-                GC.WaitForPendingFinalizers()
-            End If
-            ' oPDF gets no Quit or ReleaseComObject; it is only dropped.
-            If oPDF IsNot Nothing Then
-                oPDF = Nothing
-            End If
-            If oPPT IsNot Nothing Then
-                oPPT.Quit()
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(oPPT)
-                oPPT = Nothing
-                GC.Collect()
-                GC.WaitForPendingFinalizers()
-            End If
-        Catch ex As Exception
-        End Try
+        If oPub IsNot Nothing Then
+            oPub.Quit()
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(oPub)
+            oPub = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+        End If
+        If oExcel IsNot Nothing Then
+            ' This is an application-level Excel setting, so it is restored before quitting
+            ' rather than left as it was set during the scan.
+            oExcel.IgnoreRemoteRequests = False
+            oExcel.Quit()
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
+            oExcel = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+        End If
+        ' oPDF gets no Quit or ReleaseComObject; it is only dropped.
+        If oPDF IsNot Nothing Then
+            oPDF = Nothing
+        End If
+        If oPPT IsNot Nothing Then
+            oPPT.Quit()
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(oPPT)
+            oPPT = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+        End If
     End Sub
 
   
@@ -542,8 +540,9 @@ Partial Public Class frmMain
     End Sub
 
     Sub afterStopBool()
-        ' The flush runs on a new thread. Any exception in asd is swallowed.
-        Dim thread As New Threading.Thread(AddressOf asd)
+        ' The flush runs on a new thread, which hands it to the list's thread. Any exception in asd
+        ' is swallowed.
+        Dim thread As New Threading.Thread(Sub() lstEmailList.Invoke(New MethodInvoker(AddressOf asd)))
         thread.Start()
     End Sub
     ''' <summary>

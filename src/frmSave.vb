@@ -10,6 +10,10 @@ Public Class frmSave
             csv = True
             txt = False
         End If
+        If nlv_radio.Checked = True Then
+            csv = False
+            txt = True
+        End If
         If chkSaveFileName.Checked = True Then
             fileName = True
         ElseIf chkSaveFileName.Checked = False Then

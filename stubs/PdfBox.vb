@@ -18,6 +18,10 @@ Namespace org.pdfbox.pdmodel
         Public Function getNumberOfPages() As Integer
             Return Document.NumberOfPages
         End Function
+
+        Public Sub close()
+            Document.Dispose()
+        End Sub
     End Class
 End Namespace
 

@@ -68,13 +68,20 @@ Public Class FilterTests
     <InlineData("ToolStripButton1", "rem_t_numbercontains=555 rem_t_startwith=+", "0800 123 4567|12345")>
     <InlineData("ToolStripButton1", "rem_t_endwith=4567 keep_t_numbercontains=0", "+44 20 7946 0958|555-0199-123")>
     <InlineData("ToolStripButton1", "rem_t_digitnumber=5,12", "+44 20 7946 0958|0800 123 4567")>
+    <InlineData("ToolStripButton1", "rem_t_numbercontains=0,5 keep_t_startwith=+44", "")>
+    <InlineData("ToolStripButton1", "keep_t_startwith=9 keep_t_endwith=45", "")>
+    <InlineData("ToolStripButton1", "rem_t_startwith=+ keep_t_digitnumber=5,12", "555-0199-123|12345")>
+    <InlineData("ToolStripButton1", "rem_t_startwith=0 keep_t_numbercontains=20,555", "+44 20 7946 0958|555-0199-123")>
+    <InlineData("ToolStripButton1", "rem_t_endwith=45 keep_t_startwith=+44,555", "+44 20 7946 0958|555-0199-123")>
+    <InlineData("ToolStripButton1", "rem_t_startwith=+ keep_t_endwith=123,45", "555-0199-123|12345")>
+    <InlineData("ToolStripButton1", "keep_t_numbercontains=0,5", "+44 20 7946 0958|555-0199-123|0800 123 4567|12345")>
     Public Sub FilterPhoneListKeepsAndRemovesNumbersByTheirRules(ByVal button As String, ByVal boxes As String, ByVal expected As String)
         Ui.Run(Sub()
                    StartExtracted()
                    main.TabControl2.SelectedIndex = 1
                    Click(main, button)
                End Sub, Listing(), FilterNumbers(boxes))
-        Assert.Equal(expected.Split("|"c), Column(main.lstPhoneList, 1))
+        Assert.Equal(expected.Split({"|"c}, StringSplitOptions.RemoveEmptyEntries), Column(main.lstPhoneList, 1))
         Assert.Contains("Pocessing..", Ui.Shown)
     End Sub
 
