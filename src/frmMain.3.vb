@@ -88,6 +88,10 @@ Partial Public Class frmMain
             End If
 
         Next
+        ' The progress window is made and shown on the UI thread after this thread has started.
+        ' This call returns only once that window's loop runs, so the window closed below is the
+        ' one shown, even when every file was skipped.
+        lstFiles.Invoke(New MethodInvoker(Sub() lblFiles.Text = lstFiles.Items.Count))
         ' In auto mode the scan starts straight away on the UI thread. Otherwise the progress
         ' window is closed, which also ends the ShowDialog that AddFilesToList is waiting on.
         If chkAuto.Checked = True Then

@@ -40,6 +40,19 @@ Public Class FileListTests
         Assert.Empty(main.lstFiles.Items)
     End Sub
 
+    <Theory>
+    <InlineData(1)>
+    <InlineData(2)>
+    Public Sub AddingOnlyLockFilesListsNothingAndClosesItsProgressWindow(ByVal count As Integer)
+        Dim locks = Enumerable.Range(1, count).Select(Function(n) samples.Text("~$lock" & n & ".docx", "x")).ToArray()
+        Ui.Run(Sub()
+                   Start()
+                   Click(main, "btnAddFiles")
+               End Sub, Ui.ChooseFiles(locks))
+        Assert.Empty(main.lstFiles.Items)
+        Assert.Equal("0", main.lblFiles.Text)
+    End Sub
+
     ''' <summary>A folder with files of several types in it and in a sub folder.</summary>
     Private Function Folder() As String
         For Each name In {"a.txt", "b.docx", "c.xls", "d.pdf", "e.jpg", "sub\f.txt", "sub\g.pptx"}
