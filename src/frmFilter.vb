@@ -17,7 +17,7 @@ Public Class frmFilter
     End Sub
 
     Private Sub btnRemoveFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoveFilter.Click
-        frmMain.rmv()
+        frmMain.startRemoveFilter()
         If Not Me.Visible Then Me.Close()
     End Sub
 

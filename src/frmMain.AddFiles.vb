@@ -253,12 +253,13 @@ Partial Public Class frmMain
             ' STA is set before Start, because apartment state cannot be changed once the thread
             ' is running.
             tThread.SetApartmentState(ApartmentState.STA)
-            ' A single file uses uptodate instead of the modal progress form. progOption tells the
-            ' worker which window to close when it finishes, so it is set before the worker starts.
+            ' A single file uses showProcessingForm instead of the modal progress form. progOption
+            ' tells the worker which window to close when it finishes, so it is set before the
+            ' worker starts.
             progOption = (strFileNames.Length = 1)
             tThread.Start()
             If strFileNames.Length = 1 Then
-                uptodate()
+                showProcessingForm()
             Else
                 showProgressForm()
 

@@ -20,10 +20,10 @@ Partial Public Class frmMain
             GC.Collect()
             GC.WaitForPendingFinalizers()
         End If
-        If oDocTemp IsNot Nothing Then
-            oDocTemp.Quit()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(oDocTemp)
-            oDocTemp = Nothing
+        If oWordTemp IsNot Nothing Then
+            oWordTemp.Quit()
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(oWordTemp)
+            oWordTemp = Nothing
             GC.Collect()
             GC.WaitForPendingFinalizers()
         End If
@@ -161,11 +161,11 @@ Partial Public Class frmMain
 
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs)
         ShowRegistrationForm(BuyForm)
-        CheckResitered()
+        CheckRegistered()
     End Sub
     Private Sub mnuRegister_Click(sender As Object, e As EventArgs) Handles mnuRegister.Click
         ShowRegistrationForm(BuyForm)
-        CheckResitered()
+        CheckRegistered()
     End Sub
     Private Sub btnTheme_Click(sender As Object, e As EventArgs)
         ' Color is preset to the current back colour, so cancelling the dialog reapplies the same
@@ -252,7 +252,7 @@ Partial Public Class frmMain
         ' form instead. Callers return before this point when there are no files.
         If lstFiles.Items.Count = 1 Then
             progOption = True
-            uptodate()
+            showProcessingForm()
         End If
         If lstFiles.Items.Count > 1 Then
             progOption = False
@@ -315,7 +315,7 @@ Partial Public Class frmMain
     ''' The dialog is shown modally at width 277 while removeFilter runs. removeFilter closes it
     ''' through close_pro when done.
     ''' </summary>
-    Sub rmv()
+    Sub startRemoveFilter()
         Dim thread As New Threading.Thread(AddressOf removeFilter)
         thread.Start()
         frmpro.Width = 277
@@ -325,7 +325,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' itemsCount must equal the current row count so that Item(itemsCount) is the row just added.
     ''' </summary>
-    Sub all()
+    Sub addCollectedEmail()
         lstEmailList.Items.Add(itemsCount + 1)
         lstEmailList.Items.Item(itemsCount).SubItems.Add(AllEmailLst.Item(allemail_list).ToString)
         lstEmailList.Items(itemsCount).EnsureVisible()
@@ -374,7 +374,7 @@ Partial Public Class frmMain
         iList = New List(Of ListViewItem)
         itemsCount1 = 0
     End Sub
-    Sub stopr()
+    Sub stopProcessing()
         ' This sets a flag shared by all frmprocessing instances.
         frmprocessing.process = True
     End Sub
@@ -411,7 +411,7 @@ Partial Public Class frmMain
     ''' Only the given list is cleared, but every counter label is reset, including those for the
     ''' other list.
     ''' </summary>
-    Sub clrAllEmails(lst As ListView, str As String)
+    Sub clearResultList(lst As ListView, str As String)
         If lst.Items.Count = 0 Then
             EmptyMsg(str)
             Exit Sub
@@ -429,9 +429,9 @@ Partial Public Class frmMain
     End Sub
     Private Sub tlsClearEmails_Click(sender As Object, e As EventArgs) Handles tlsClearEmails.Click
         If TabControl2.SelectedIndex = 0 Then
-            clrAllEmails(lstEmailList, "Emails")
+            clearResultList(lstEmailList, "Emails")
         Else
-            clrAllEmails(lstPhoneList, "Phone Numbers")
+            clearResultList(lstPhoneList, "Phone Numbers")
         End If
     End Sub
     Private Sub tlsFilterEmails_Click(sender As Object, e As EventArgs) Handles tlsFilterEmails.Click
@@ -446,7 +446,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub tlsActivate_Click(sender As Object, e As EventArgs) Handles tlsActivate.Click
         ShowRegistrationForm(BuyForm)
-        CheckResitered()
+        CheckRegistered()
     End Sub
     Private Sub tlsExtract_Click(sender As Object, e As EventArgs) Handles tlsExtract.Click
         totalFiles = lstFiles.Items.Count
@@ -498,7 +498,7 @@ Partial Public Class frmMain
         End If
         initiated()
     End Sub
-    Sub uptodate()
+    Sub showProcessingForm()
         Try
             frmpro = New frmprocessing()
             frmpro.ShowDialog()
@@ -506,29 +506,29 @@ Partial Public Class frmMain
             frmpro.Close()
         End Try
     End Sub
-    Sub flt()
+    Sub startEmailEndingFilter()
         ' An empty email list makes filtering a no-op, and no thread or dialog is started.
         If lstEmailList.Items.Count = 0 Then Exit Sub
-        Dim thread As New Threading.Thread(AddressOf email)
+        Dim thread As New Threading.Thread(AddressOf FilterEmailEndings)
         thread.Start()
-        uptodate()
+        showProcessingForm()
         If thread.IsAlive Then Application.DoEvents()
     End Sub
     Private Sub clear()
         lstEmailList.Items.Clear()
     End Sub
-    Private Sub eml()
+    Private Sub copyEmailRow()
         ' emails must already hold more than c elements. filter_button_Click sizes it to one.
         emails(c) = lstEmailList.Items(c).SubItems(1).Text
     End Sub
-    Sub updatation()
+    Sub updateFilterProgress()
         ' The percentage uses floating-point division. For example, i = 1 with file_count = 8
         ' gives 12.5, which Math.Round's default to-even rounding makes 12. A file_count of zero
         ' yields NaN or Infinity text, not an exception.
         frmP.pbFiles.Value = i
         frmP.lblProgressPer.Text = Math.Round((i * 100) / file_count) & " %"
     End Sub
-    Sub asd()
+    Sub flushFilteredEmails()
         Try
             lstEmailList.Items.AddRange(iList.ToArray)
             lstEmailList.Items(lstEmailList.Items.Count - 1).EnsureVisible()
@@ -540,9 +540,9 @@ Partial Public Class frmMain
     End Sub
 
     Sub afterStopBool()
-        ' The flush runs on a new thread, which hands it to the list's thread. Any exception in asd
-        ' is swallowed.
-        Dim thread As New Threading.Thread(Sub() lstEmailList.Invoke(New MethodInvoker(AddressOf asd)))
+        ' The flush runs on a new thread, which hands it to the list's thread. Any exception in
+        ' flushFilteredEmails is swallowed.
+        Dim thread As New Threading.Thread(Sub() lstEmailList.Invoke(New MethodInvoker(AddressOf flushFilteredEmails)))
         thread.Start()
     End Sub
     ''' <summary>
@@ -556,7 +556,7 @@ Partial Public Class frmMain
             Try
                 ' Rows are buffered and added to the control 100 at a time. itn is the position
                 ' within the buffer and it is the running row number. Rows after the last full
-                ' batch stay in iList until asd flushes them.
+                ' batch stay in iList until flushFilteredEmails flushes them.
                 iList.Add(New ListViewItem(it + 1))
                 iList.Item(itn).SubItems.Add(email)
                 Dim c As Integer = iList.Count - 1
@@ -576,9 +576,9 @@ Partial Public Class frmMain
             End Try
         End If
     End Sub
-    Private Sub adding()
+    Private Sub addFilteredEmail()
         Application.DoEvents()
-        ' Same rule as all(): itemsCount must match the row count, and emails(a) must exist.
+        ' Same rule as addCollectedEmail: itemsCount must match the row count, and emails(a) must exist.
         lstEmailList.Items.Add(itemsCount + 1)
         lstEmailList.Items.Item(itemsCount).SubItems.Add(emails(a))
         lstEmailList.Items(itemsCount).EnsureVisible()

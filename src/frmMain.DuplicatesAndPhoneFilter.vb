@@ -101,7 +101,7 @@ Partial Public Class frmMain
             End If
         End If
     End Sub
-    Public Sub rng()
+    Public Sub addAllFoundItems()
 
         lstEmailList.Items.AddRange(ItemsArrTempFull.ToArray)
 
@@ -461,6 +461,6 @@ Partial Public Class frmMain
 
         ' Column 0 holds the row number, so SubItems(1) is the phone number. counter must be a
         ' valid row index.
-        lststring = lstPhoneList.Items(counter).SubItems().Item(1).Text
+        listedNumber = lstPhoneList.Items(counter).SubItems().Item(1).Text
     End Sub
 End Class

@@ -5,14 +5,14 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 #Region "Email"
-    Public Sub email()
+    Public Sub FilterEmailEndings()
         AllEmailLst.Clear()
         filterButton = True
         it = 0
         itn = 0
         stopPro = False
 
-        emarrcout = 0
+        emailArrIndex = 0
         If lstEmailList.Items.Count = 0 Then
             lstEmailList.Invoke(New MethodInvoker(AddressOf close_pro))
             EmptyMsg("Emails")
@@ -21,7 +21,7 @@ Partial Public Class frmMain
         lstEmailList.Invoke(New MethodInvoker(AddressOf email_arr))
         For e As Integer = 0 To lstEmailList.Items.Count - 1
             lstEmailList.Invoke(New MethodInvoker(AddressOf addemail_arr))
-            emarrcout = emarrcout + 1
+            emailArrIndex = emailArrIndex + 1
         Next
         Try
             If frmFilter.check = True Then
@@ -48,7 +48,7 @@ NextContain:
                 Next
                 stopBool = True
                 If stopBool = True Then
-                    lstEmailList.Invoke(New Windows.Forms.MethodInvoker(AddressOf asd))
+                    lstEmailList.Invoke(New Windows.Forms.MethodInvoker(AddressOf flushFilteredEmails))
                     stopBool = False
                 End If
             End If
@@ -76,7 +76,7 @@ NextContainNot:
                 Next
                 stopBool = True
                 If stopBool = True Then
-                    lstEmailList.Invoke(New Windows.Forms.MethodInvoker(AddressOf asd))
+                    lstEmailList.Invoke(New Windows.Forms.MethodInvoker(AddressOf flushFilteredEmails))
                     stopBool = False
                 End If
             End If
@@ -100,9 +100,9 @@ NextContainNot:
             ' The filter runs on a worker thread that calls back through Invoke, and Invoke waits
             ' for the UI thread. Pumping messages here, rather than blocking on the thread, lets
             ' those calls run and keeps the window responsive.
-            Dim te As New Threading.Thread(AddressOf FilterEmails1)
+            Dim te As New Threading.Thread(AddressOf FilterListedEmails)
             te.Start()
-            uptodate()
+            showProcessingForm()
             While te.IsAlive
                 System.Windows.Forms.Application.DoEvents()
             End While
@@ -112,31 +112,31 @@ NextContainNot:
         ReDim emailArr(0 To lstEmailList.Items.Count - 1)
     End Sub
     Public Sub addemail_arr()
-        ' Column 1 holds the address. emarrcout must be below the size set by email_arr.
-        emailArr(emarrcout) = lstEmailList.Items(emarrcout).SubItems(1).Text
-        Dim email As String = lstEmailList.Items(emarrcout).SubItems(1).Text
+        ' Column 1 holds the address. emailArrIndex must be below the size set by email_arr.
+        emailArr(emailArrIndex) = lstEmailList.Items(emailArrIndex).SubItems(1).Text
+        Dim email As String = lstEmailList.Items(emailArrIndex).SubItems(1).Text
         AllEmailLst.Add(email)
     End Sub
-    Public Sub FilterEmails1()
+    Public Sub FilterListedEmails()
         AllEmailLst.Clear()
         filterButton = True
         it = 0
         itn = 0
         stopPro = False
 
-        emarrcout = 0
+        emailArrIndex = 0
         If lstEmailList.Items.Count = 0 Then
             lstEmailList.Invoke(New MethodInvoker(AddressOf close_pro))
             EmptyMsg("Emails")
             Exit Sub
         End If
         ' Copies the list through Invoke because the ListView belongs to the UI thread. Invoke is
-        ' synchronous, so emarrcout is advanced only after addemail_arr has read it for the
+        ' synchronous, so emailArrIndex is advanced only after addemail_arr has read it for the
         ' current row.
         lstEmailList.Invoke(New MethodInvoker(AddressOf email_arr))
         For e As Integer = 0 To lstEmailList.Items.Count - 1
             lstEmailList.Invoke(New MethodInvoker(AddressOf addemail_arr))
-            emarrcout = emarrcout + 1
+            emailArrIndex = emailArrIndex + 1
         Next
 
         Try
@@ -162,7 +162,7 @@ NextContainNot:
                 Next
                 stopBool = True
                 If stopBool = True Then
-                    lstEmailList.Invoke(New MethodInvoker(AddressOf asd))
+                    lstEmailList.Invoke(New MethodInvoker(AddressOf flushFilteredEmails))
                     stopBool = False
                 End If
             End If
@@ -207,7 +207,7 @@ NextContainNot:
             ' just before.
             For Each s In AllEmailLst
                 If IsValid(s, strContains, strContainsNot) = True Then
-                    lststr = s
+                    emailToAdd = s
                     lstEmailList.Invoke(New MethodInvoker(AddressOf add_eml))
                 End If
             Next
@@ -224,7 +224,7 @@ NextContainNot:
     ''' </summary>
     Public Sub add_eml()
         lstEmailList.Items.Add((itemsCount + 1))
-        lstEmailList.Items(itemsCount).SubItems.Add(lststr)
+        lstEmailList.Items(itemsCount).SubItems.Add(emailToAdd)
         lstEmailList.Items(itemsCount).EnsureVisible()
         itemsCount = itemsCount + 1
     End Sub
@@ -259,7 +259,7 @@ NextContainNot:
     ''' Writes "address,column 3" on each line. Under On Error Resume Next, a row whose columns
     ''' cannot be read is skipped instead of stopping the save.
     ''' </summary>
-    Sub saveEmails1(ByVal ActiveEmailsList As ListView)
+    Sub saveEmailsWithFiles(ByVal ActiveEmailsList As ListView)
         On Error Resume Next
         stopPro = False
         Dim lVItem As ListViewItem
@@ -293,16 +293,16 @@ NextContainNot:
     Private Sub tlsSaveEmails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlsSaveEmails.Click
         Save_button.PerformClick()
     End Sub
-    Private Sub cle()
+    Private Sub clearEmailsText()
         txtEmails.Text = ""
     End Sub
-    Private Sub ss()
+    Private Sub saveAndOpenEmailsText()
         ' Saved as plain text so the RichTextBox formatting is not written, then opened with the
         ' program registered for the file type.
-        txtEmails.SaveFile(filt, RichTextBoxStreamType.PlainText)
-        System.Diagnostics.Process.Start(filt)
+        txtEmails.SaveFile(savePath, RichTextBoxStreamType.PlainText)
+        System.Diagnostics.Process.Start(savePath)
     End Sub
-    Private Sub loads()
+    Private Sub writeEmailsText()
         If lstEmailList.Items.Count = 0 Then
             EmptyMsg("Emails")
             Exit Sub
@@ -310,16 +310,16 @@ NextContainNot:
         Try
 
             If txtEmails.InvokeRequired = True Then
-                txtEmails.Invoke(New MethodInvoker(AddressOf cle))
+                txtEmails.Invoke(New MethodInvoker(AddressOf clearEmailsText))
             End If
             System.Windows.Forms.Application.DoEvents()
             If frmSave.chkSaveFileName.Checked = False Then
-                saveEmails(lstEmailList, del)
+                saveEmails(lstEmailList, saveDelimiter)
             Else
-                saveEmails1(lstEmailList)
+                saveEmailsWithFiles(lstEmailList)
             End If
             If txtEmails.InvokeRequired = True Then
-                txtEmails.Invoke(New MethodInvoker(AddressOf ss))
+                txtEmails.Invoke(New MethodInvoker(AddressOf saveAndOpenEmailsText))
             End If
 
 
@@ -335,11 +335,11 @@ NextContainNot:
             SaveFileDialog1.Filter = filterStr
             SaveFileDialog1.ShowDialog()
             tempfilename = SaveFileDialog1.FileName
-            ' An empty name means the dialog was cancelled. del and filt are kept for the threaded
-            ' save path in loads and ss.
+            ' An empty name means the dialog was cancelled. saveDelimiter and savePath are kept for
+            ' the threaded save path in writeEmailsText and saveAndOpenEmailsText.
             If tempfilename <> "" Then
-                del = delChar
-                filt = tempfilename
+                saveDelimiter = delChar
+                savePath = tempfilename
                 loadEmails(delChar, tempfilename)
             End If
         Catch ex As Exception
@@ -358,16 +358,16 @@ NextContainNot:
 
         sw.WriteLine(emails(item_count))
     End Sub
-    Public Sub ini()
-        strin = lstEmailList.Items(item_count).Text & " , " & lstEmailList.Items(item_count).SubItems(1).Text & " , " & lstEmailList.Items(item_count).SubItems(2).Text
+    Public Sub readRowText()
+        rowText = lstEmailList.Items(item_count).Text & " , " & lstEmailList.Items(item_count).SubItems(1).Text & " , " & lstEmailList.Items(item_count).SubItems(2).Text
 
     End Sub
     Sub insertings(ByVal ls As ListView)
         If ls.InvokeRequired Then
-            Dim d As New inserting(AddressOf ini)
+            Dim d As New inserting(AddressOf readRowText)
             Me.Invoke(d, New Object() {(ls)})
         End If
-        sw.WriteLine(strin)
+        sw.WriteLine(rowText)
     End Sub
 
     Sub notFileName()
@@ -375,7 +375,7 @@ NextContainNot:
     End Sub
 
 
-    Public Sub storstring()
+    Public Sub writeRowWithFile()
 
         ' Phone rows carry a file column at SubItems(2). Rows with no third column are written
         ' without it.
@@ -385,7 +385,7 @@ NextContainNot:
             sw.WriteLine(lstList.Items(item_count).Text & " , " & lstList.Items(item_count).SubItems(1).Text)
         End If
     End Sub
-    Public Sub hiden()
+    Public Sub hideProcessingForm()
         ' Errors from closing the progress form are ignored so the save can go on.
         Try
             frmpro.Close()
@@ -393,7 +393,7 @@ NextContainNot:
 
         End Try
     End Sub
-    Public Sub visibl()
+    Public Sub showProcessingOnTop()
         Try
 
             frmpro.Visible = True
@@ -403,31 +403,31 @@ NextContainNot:
         End Try
     End Sub
     Public Sub strbuilder()
-        stb.Append(lstEmailList.Invoke(New MethodInvoker(AddressOf storstring)))
+        stb.Append(lstEmailList.Invoke(New MethodInvoker(AddressOf writeRowWithFile)))
 
     End Sub
     Private Sub save_csv()
-        lstList.Invoke(New MethodInvoker(AddressOf hiden))
-        Dim txtSaveDilog As New SaveFileDialog
+        lstList.Invoke(New MethodInvoker(AddressOf hideProcessingForm))
+        Dim saveDialog As New SaveFileDialog
         ' The first filter entry is the type the dialog selects by default, so its order follows
         ' the format chosen in frmSave.
         If frmSave.csv Then
-            txtSaveDilog.Filter = "Excel Document(*.csv)|*.csv|Text Document (*.txt)|*.txt"
+            saveDialog.Filter = "Excel Document(*.csv)|*.csv|Text Document (*.txt)|*.txt"
         ElseIf frmSave.txt Then
-            txtSaveDilog.Filter = "Text Document (*.txt)|*.txt|Excel Document(*.csv)|*.csv"
+            saveDialog.Filter = "Text Document (*.txt)|*.txt|Excel Document(*.csv)|*.csv"
 
         Else
-            txtSaveDilog.Filter = "Excel Document(*.csv)|*.csv|Text Document (*.txt)|*.txt"
+            saveDialog.Filter = "Excel Document(*.csv)|*.csv|Text Document (*.txt)|*.txt"
 
         End If
         item_count = 0
         stopPro = False
 
-        Dim result As DialogResult = txtSaveDilog.ShowDialog
+        Dim result As DialogResult = saveDialog.ShowDialog
         If result = DialogResult.OK Then
-            lstList.Invoke(New MethodInvoker(AddressOf visibl))
+            lstList.Invoke(New MethodInvoker(AddressOf showProcessingOnTop))
             ReDim emails(0 To lstList.Items.Count - 1)
-            Dim tempfilename As String = txtSaveDilog.FileName
+            Dim tempfilename As String = saveDialog.FileName
             ' Opens in append mode: choosing an existing file adds the rows after its current
             ' contents.
             sw = My.Computer.FileSystem.OpenTextFileWriter(tempfilename, True)
@@ -436,7 +436,7 @@ NextContainNot:
             Dim colu As Integer = 0
             Dim ItemArr(0 To cou) As String
             stb = New System.Text.StringBuilder
-            ' Without file names, each line is "index , address". With them, storstring adds the
+            ' Without file names, each line is "index , address". With them, writeRowWithFile adds the
             ' file column when the row has one.
             If frmSave.fileName = False Then
                 For item_count = 0 To lstList.Items.Count - 1
@@ -449,7 +449,7 @@ NextContainNot:
             End If
             If frmSave.fileName = True Then
                 For item_count = 0 To lstList.Items.Count - 1
-                    lstList.Invoke(New MethodInvoker(AddressOf storstring))
+                    lstList.Invoke(New MethodInvoker(AddressOf writeRowWithFile))
                     If stopPro = True Then
                         Exit For
                     End If
@@ -465,9 +465,9 @@ NextContainNot:
         End If
 
     End Sub
-    Private Sub add()
+    Private Sub queueSave_txtNewLine()
         If lstEmailList.InvokeRequired Then
-            Dim d As New dele(AddressOf add)
+            Dim d As New dele(AddressOf queueSave_txtNewLine)
             Me.BeginInvoke(d)
         Else
             save_txtNewLine()
@@ -479,21 +479,21 @@ NextContainNot:
         End If
     End Sub
     Private Sub save_txtNewLine()
-        Dim txtSaveDilog As New SaveFileDialog
-        lstList.Invoke(New MethodInvoker(AddressOf hiden))
-        txtSaveDilog.Filter = "Text Document (*.txt)|*.txt"
+        Dim saveDialog As New SaveFileDialog
+        lstList.Invoke(New MethodInvoker(AddressOf hideProcessingForm))
+        saveDialog.Filter = "Text Document (*.txt)|*.txt"
 
 
-        Dim result As DialogResult = txtSaveDilog.ShowDialog
+        Dim result As DialogResult = saveDialog.ShowDialog
         If result = DialogResult.OK Then
-            lstList.Invoke(New MethodInvoker(AddressOf visibl))
+            lstList.Invoke(New MethodInvoker(AddressOf showProcessingOnTop))
             ReDim emails(0 To lstList.Items.Count - 1)
-            Dim tempfilename As String = txtSaveDilog.FileName
+            Dim tempfilename As String = saveDialog.FileName
             sw = My.Computer.FileSystem.OpenTextFileWriter(tempfilename, True)
 
 
             For item_count = 0 To lstList.Items.Count - 1
-                lstList.Invoke(New MethodInvoker(AddressOf storstring))
+                lstList.Invoke(New MethodInvoker(AddressOf writeRowWithFile))
             Next
             sw.Close()
             lstList.Invoke(New MethodInvoker(AddressOf close_pro))
@@ -542,7 +542,7 @@ NextContainNot:
             If frmSave.chkSaveFileName.Checked = False Then
                 saveEmails(lstEmailList, newChar)
             Else
-                saveEmails1(lstEmailList)
+                saveEmailsWithFiles(lstEmailList)
             End If
             txtEmails.SaveFile(tempfilename, RichTextBoxStreamType.PlainText)
             Process.Start(tempfilename)

@@ -33,7 +33,7 @@ Partial Public Class frmMain
     Private Sub btnLoadFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadFiles.Click
         loadAndSearchFiles()
     End Sub
-    Public Sub f()
+    Public Sub listFolderFiles()
         Dim fdir As String = frmSearch_load.lblSelectedDir.Text
         Dim fallsub As Integer
         If frmSearch_load.optAllDirectories.Checked = True Then
@@ -46,7 +46,7 @@ Partial Public Class frmMain
         strFileNames = GetFiles(fdir, t.Replace(",", ";"), fallsub)
     End Sub
 
-    Public Sub test()
+    Public Sub listSelectedFolderFiles()
         Dim perdir As String = frmSearch_load.lblSelectedDir.Text
         Dim fileExt As String = frmSearch_load.extString
         Dim fallsubs As Integer
@@ -99,7 +99,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdRemoveSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RemoveSeletedFromList()
+        RemoveSelectedFromList()
 
     End Sub
 
@@ -108,14 +108,14 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRemove.Click
-        RemoveSeletedFromList()
+        RemoveSelectedFromList()
     End Sub
 
     Private Sub mnuEmpty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEmpty.Click
         RemoveAllFilesFromList()
     End Sub
 
-    Private Sub RemoveSeletedFromList()
+    Private Sub RemoveSelectedFromList()
         stopPro = False
         If lstFiles.Items.Count = 0 Then
             MsgBox("File list is Empty!", MsgBoxStyle.Information, "Remove Files Info!")
@@ -251,7 +251,7 @@ Partial Public Class frmMain
         CountOfNumber = 0
         CountOfEmail = 0
         FileToProcess = ""
-        FileExtenstion = ""
+        FileExtension = ""
         NumOfRow = 0
         allEmailCount = 0
         AlldupEmailsCount = 0
@@ -307,9 +307,9 @@ Partial Public Class frmMain
             ' Keeps only the dot plus two letters of the extension, so ".docx" and ".doc" both
             ' become ".do", ".pdf" becomes ".pd" and ".txt" becomes ".tx". The prefix test below
             ' is made on this value.
-            FileExtenstion = Mid(Path.GetExtension(FileToProcess), 1, 3).ToLower
+            FileExtension = Mid(Path.GetExtension(FileToProcess), 1, 3).ToLower
             G_Lvi = fLvi
-            chkExt = Path.GetExtension(FileToProcess).ToLower
+            fileExt = Path.GetExtension(FileToProcess).ToLower
             fileCounter = G_Lvi.Index
             statusCurrent = "Processing..." & vbNewLine & fLvi.Text
 
@@ -333,7 +333,7 @@ Partial Public Class frmMain
             ' Word, RTF, Excel, PowerPoint, ".pu" and PDF prefixes go to the background worker.
             ' Every other extension is read as plain text, and a load failure marks the row as
             ' unsupported or corrupt.
-            If FileExtenstion <> ".do" And FileExtenstion <> ".rt" And FileExtenstion <> ".xl" And FileExtenstion <> ".pp" And FileExtenstion <> ".pu" And FileExtenstion <> ".pd" Then
+            If FileExtension <> ".do" And FileExtension <> ".rt" And FileExtension <> ".xl" And FileExtension <> ".pp" And FileExtension <> ".pu" And FileExtension <> ".pd" Then
                 txtTemp.Text = ""
                 Try
                     Dim AllnumbersCount As Integer = 0
@@ -417,12 +417,12 @@ Partial Public Class frmMain
                     selectTabsPage(TabControl2, 0)
                     ' The worker thread reads matches from this shared field, so it must be set
                     ' before the thread starts.
-                    matchs = matchsEmails
+                    foundMatches = matchsEmails
                     Dim thread_Email As New System.Threading.Thread(AddressOf addItem)
                     thread_Email.Start(lstEmailList)
                     ' On the window's thread this waits with DoEvents so the form keeps repainting;
                     ' the worker's thread joins, as only the window's thread may pump its messages.
-                    ' The email thread always ends before matchs is overwritten with the phone
+                    ' The email thread always ends before foundMatches is overwritten with the phone
                     ' matches.
                     While thread_Email.IsAlive
                         If InvokeRequired Then thread_Email.Join() Else Application.DoEvents()
@@ -462,7 +462,7 @@ Partial Public Class frmMain
                 Exit Sub
             End If
 
-            matchs = _matchslp
+            foundMatches = _matchslp
             selectTabsPage(TabControl2, 1)
 
             Dim thread_Number As New System.Threading.Thread(AddressOf addItem)

@@ -41,9 +41,9 @@ Partial Public Class frmMain
             End Try
         End If
     End Sub
-    Public Sub addPhoneLists(ByVal des_ctrl As Object, ByVal oVar As Object)
+    Public Sub addListRows(ByVal des_ctrl As Object, ByVal oVar As Object)
         If des_ctrl.InvokeRequired Then
-            Dim d As New addPhoneList(AddressOf addPhoneLists)
+            Dim d As New addPhoneList(AddressOf addListRows)
             Me.Invoke(d, New Object() {des_ctrl, oVar})
         Else
             Try
@@ -59,7 +59,7 @@ Partial Public Class frmMain
         Dim tmp As New List(Of ListViewItem)
         Dim lviCount As Integer = 0
         Dim FileCount As Integer = 0
-        For zCount As Integer = FileCount To matchs.Count - 1
+        For zCount As Integer = FileCount To foundMatches.Count - 1
             ' stopPro is checked before each match; an early exit still flushes and reports the
             ' items gathered so far.
             If stopPro Then Exit For
@@ -72,19 +72,19 @@ Partial Public Class frmMain
                     CountOfEmail += 1
                 End If
                 If lstGetitems.Name = "lstPhoneList" Then
-                    AllNumbersList.Add(matchs(zCount).Value)
+                    AllNumbersList.Add(foundMatches(zCount).Value)
                     Allnumbers_perFile += 1
                     ' The dictionary key is the match text and the value is the file it was first
                     ' seen in.
-                    If UniqueNumbersList.ContainsKey(matchs(zCount).Value) = False Then
-                        UniqueNumbersList.Add(matchs(zCount).Value, Path.GetFileName(FileToProcess))
+                    If UniqueNumbersList.ContainsKey(foundMatches(zCount).Value) = False Then
+                        UniqueNumbersList.Add(foundMatches(zCount).Value, Path.GetFileName(FileToProcess))
                     End If
                     tmp.Add(New ListViewItem(CountOfNumber))
                 Else
-                    AllEmailLst.Add(matchs(zCount).Value)
+                    AllEmailLst.Add(foundMatches(zCount).Value)
                     AllEmails_perFile += 1
-                    If AllUniqueEmailLst.ContainsKey(matchs(zCount).Value) = False Then
-                        AllUniqueEmailLst.Add(matchs(zCount).Value, Path.GetFileName(FileToProcess))
+                    If AllUniqueEmailLst.ContainsKey(foundMatches(zCount).Value) = False Then
+                        AllUniqueEmailLst.Add(foundMatches(zCount).Value, Path.GetFileName(FileToProcess))
                         uniqueEmails_perFile += 1
                     Else
                         dupEmails_perFile += 1
@@ -93,7 +93,7 @@ Partial Public Class frmMain
                     tmp.Add(New ListViewItem(CountOfEmail))
                 End If
                 Try
-                    tmp.Item(lviCount).SubItems.Add(matchs(zCount).Value)
+                    tmp.Item(lviCount).SubItems.Add(foundMatches(zCount).Value)
                     tmp.Item(lviCount).SubItems.Add(Path.GetFileName(FileToProcess))
                     lviCount += 1
                 Catch ex As Exception
@@ -101,21 +101,21 @@ Partial Public Class frmMain
                 ' Items are sent to the ListView in batches of 700 so each cross-thread Invoke
                 ' carries many rows instead of one.
                 If lviCount = 700 Then
-                    addPhoneLists(lstGetitems, tmp)
+                    addListRows(lstGetitems, tmp)
                     tmp.Clear()
                     lviCount = 0
                 End If
             Else
                 If lstGetitems.Name = "lstPhoneList" Then
-                    AllNumbersList.Add(matchs(zCount).Value)
+                    AllNumbersList.Add(foundMatches(zCount).Value)
                     Allnumbers_perFile += 1
 
 
-                    If UniqueNumbersList.ContainsKey(matchs(zCount).Value) = False Then
-                        UniqueNumbersList.Add(matchs(zCount).Value, Path.GetFileName(FileToProcess))
+                    If UniqueNumbersList.ContainsKey(foundMatches(zCount).Value) = False Then
+                        UniqueNumbersList.Add(foundMatches(zCount).Value, Path.GetFileName(FileToProcess))
                         CountOfNumber += 1
                         tmp.Add(New ListViewItem(CountOfNumber))
-                        tmp.Item(lviCount).SubItems.Add(matchs(zCount).Value)
+                        tmp.Item(lviCount).SubItems.Add(foundMatches(zCount).Value)
                         tmp.Item(lviCount).SubItems.Add(Path.GetFileName(FileToProcess))
                         lviCount += 1
                         NumbersCount_perFile += 1
@@ -123,14 +123,14 @@ Partial Public Class frmMain
                         dupNumbersCount_perFile += 1
                     End If
                 Else
-                    AllEmailLst.Add(matchs(zCount).Value)
+                    AllEmailLst.Add(foundMatches(zCount).Value)
                     AllEmails_perFile += 1
 
-                    If AllUniqueEmailLst.ContainsKey(matchs(zCount).Value) = False Then
-                        AllUniqueEmailLst.Add(matchs(zCount).Value, Path.GetFileName(FileToProcess))
+                    If AllUniqueEmailLst.ContainsKey(foundMatches(zCount).Value) = False Then
+                        AllUniqueEmailLst.Add(foundMatches(zCount).Value, Path.GetFileName(FileToProcess))
                         CountOfEmail += 1
                         tmp.Add(New ListViewItem(CountOfEmail))
-                        tmp.Item(lviCount).SubItems.Add(matchs(zCount).Value)
+                        tmp.Item(lviCount).SubItems.Add(foundMatches(zCount).Value)
                         tmp.Item(lviCount).SubItems.Add(Path.GetFileName(FileToProcess))
                         lviCount += 1
                         uniqueEmails_perFile += 1
@@ -141,7 +141,7 @@ Partial Public Class frmMain
                     End If
                 End If
                 If lviCount = 700 Then
-                    addPhoneLists(lstGetitems, tmp)
+                    addListRows(lstGetitems, tmp)
                     tmp.Clear()
                     lviCount = 0
                 End If
@@ -149,7 +149,7 @@ Partial Public Class frmMain
         Next
         ' lviCount is reset to 0 whenever it reaches 700, so this always flushes the last partial
         ' batch, which may be empty.
-        If lviCount <> 700 Then addPhoneLists(lstGetitems, tmp) : tmp.Clear() : lviCount = 0
+        If lviCount <> 700 Then addListRows(lstGetitems, tmp) : tmp.Clear() : lviCount = 0
 
         ' This runs on a worker thread, and the counters are labels of the window, so they are
         ' written on the window's thread.
@@ -179,17 +179,17 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub startAnalyzingFiles()
-        ' FileExtenstion is compared as a dot plus two letters, so one branch covers several full
+        ' FileExtension is compared as a dot plus two letters, so one branch covers several full
         ' extensions; any other value leaves the file unprocessed.
-        If FileExtenstion = ".do" Or FileExtenstion = ".rt" Then
+        If FileExtension = ".do" Or FileExtension = ".rt" Then
             openWordFiles()
-        ElseIf FileExtenstion = ".xl" Then
+        ElseIf FileExtension = ".xl" Then
             openExcelFiles()
-        ElseIf FileExtenstion = ".pd" Then
+        ElseIf FileExtension = ".pd" Then
             openAndCountPdfFiles()
-        ElseIf FileExtenstion = ".pp" Then
+        ElseIf FileExtension = ".pp" Then
             openPowerPointFiles()
-        ElseIf FileExtenstion = ".pu" Then
+        ElseIf FileExtension = ".pu" Then
             openAndCountPublisherFiles()
         End If
     End Sub
@@ -209,10 +209,10 @@ Partial Public Class frmMain
                 oWord.Visible = False
             End Try
             Try
-                Dim dummy As Integer = oDocTemp.Windows.Count
+                Dim dummy As Integer = oWordTemp.Windows.Count
             Catch ex As Exception
-                oDocTemp = CreateObject("Word.Application")
-                oDocTemp.Visible = False
+                oWordTemp = CreateObject("Word.Application")
+                oWordTemp.Visible = False
             End Try
             oWord.Visible = False
             Try

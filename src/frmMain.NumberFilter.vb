@@ -27,7 +27,7 @@ Partial Public Class frmMain
 
         Dim EmailList As New List(Of String)
         Dim status As Boolean = False
-        lststring = ""
+        listedNumber = ""
         counter = 0
 
         ' Only the drop rules copy the ListView text into EmailList. With no drop rule, EmailList
@@ -39,7 +39,7 @@ Partial Public Class frmMain
                 ' Invoke runs the read on the ListView's thread, since this method also runs off
                 ' that thread.
                 lstNumber.Invoke(New MethodInvoker(AddressOf getLstString))
-                EmailList.Add(lststring)
+                EmailList.Add(listedNumber)
             Next
 
             If (RnumDigit.Count <> 0) Then

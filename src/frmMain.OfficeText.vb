@@ -9,50 +9,50 @@ Partial Public Class frmMain
 
 #Region "Extract Files"
     ''' <summary>
-    ''' All text of the open document is gathered into WordP and passed to extractEmails once: the
+    ''' All text of the open document is gathered into gatheredText and passed to extractEmails once: the
     ''' main text, then each ticked part. Each part is prefixed with a space so it cannot run into
     ''' the text before it.
     ''' </summary>
     Private Sub countWordFiles()
         With oWord.ActiveDocument
-            WordP = .Content.Text
+            gatheredText = .Content.Text
             If chkComment.Checked = True Then
                 For n As Integer = 1 To .Comments.Count
-                    WordP = WordP & " " & .Comments(n).Range.Text
+                    gatheredText = gatheredText & " " & .Comments(n).Range.Text
                 Next
             End If
             If chkFootNote.Checked = True Then
                 For n As Integer = 1 To .Footnotes.Count
-                    WordP = WordP & " " & .Footnotes(n).Range.Text
+                    gatheredText = gatheredText & " " & .Footnotes(n).Range.Text
                 Next
             End If
             If chkEndNote.Checked = True Then
                 For n As Integer = 1 To .Endnotes.Count
-                    WordP = WordP & " " & .Endnotes(n).Range.Text
+                    gatheredText = gatheredText & " " & .Endnotes(n).Range.Text
                 Next
             End If
             For sec As Integer = 1 To .Sections.Count
                 If chkHeader.Checked = True Then
                     For n As Integer = 1 To .Sections(sec).Headers.Count
-                        WordP = WordP & " " & .Sections(sec).Headers(n).Range.Text
+                        gatheredText = gatheredText & " " & .Sections(sec).Headers(n).Range.Text
                     Next
                 End If
                 If chkFooter.Checked = True Then
                     For n As Integer = 1 To .Sections(sec).Footers.Count
-                        WordP = WordP & " " & .Sections(sec).Footers(n).Range.Text
+                        gatheredText = gatheredText & " " & .Sections(sec).Footers(n).Range.Text
                     Next
                 End If
             Next
             If chkTextFrame.Checked = True Then
                 For n As Integer = 1 To .Shapes.Count
-                    If .Shapes(n).TextFrame.HasText Then WordP = WordP & " " & .Shapes(n).TextFrame.TextRange.Text
+                    If .Shapes(n).TextFrame.HasText Then gatheredText = gatheredText & " " & .Shapes(n).TextFrame.TextRange.Text
                 Next
             End If
         End With
 
         SetText(lstFiles, G_Lvi.SubItems(3), "Searching Document...")
 
-        extractEmails(WordP)
+        extractEmails(gatheredText)
     End Sub
 
     Private Sub countExcelFiles()
@@ -64,7 +64,7 @@ Partial Public Class frmMain
         Dim TempF As String
         TempF = tmpFolder & "\temp1.txt"
         For x = 1 To oExcel.ActiveWorkbook.Sheets.Count
-            WordP = ""
+            gatheredText = ""
             Dim FF As String
             FF = tmpFolder & "\"
             Dim FF1 As String
@@ -78,7 +78,7 @@ Partial Public Class frmMain
 
             ' If reading fails, only shape text is searched for this sheet.
             Try
-                WordP = File.ReadAllText(FF1)
+                gatheredText = File.ReadAllText(FF1)
             Catch ex As Exception
 
             End Try
@@ -86,15 +86,15 @@ Partial Public Class frmMain
                 For Each shp In oExcel.Sheets(x).Shapes
                     ' Each piece of text is prefixed with a space so it cannot run into the
                     ' previous text and merge into one address.
-                    If shp.Type = 1 Or shp.Type = 17 Then WordP = WordP & " " & shp.TextFrame.Characters.Text
+                    If shp.Type = 1 Or shp.Type = 17 Then gatheredText = gatheredText & " " & shp.TextFrame.Characters.Text
                     If shp.Type = 24 Then
                         For j = 1 To shp.GroupItems.Count
-                            WordP = WordP & " " & shp.GroupItems.Item(j).TextEffect.Text
+                            gatheredText = gatheredText & " " & shp.GroupItems.Item(j).TextEffect.Text
                         Next
                     End If
                     If shp.Type = 21 Then
                         For j = 1 To shp.GroupItems.Count
-                            WordP = WordP & " " & shp.GroupItems.Item(j).TextFrame.Characters.Text
+                            gatheredText = gatheredText & " " & shp.GroupItems.Item(j).TextFrame.Characters.Text
                         Next
                     End If
                 Next
@@ -102,7 +102,7 @@ Partial Public Class frmMain
 
             SetText(lstFiles, G_Lvi.SubItems(3), "Searching Sheet..." & x)
 
-            extractEmails(WordP)
+            extractEmails(gatheredText)
             IO.File.Delete(FF1)
         Next
     End Sub

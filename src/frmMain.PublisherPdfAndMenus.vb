@@ -5,13 +5,13 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' All text on one slide is gathered into WordP and passed to extractEmails once per slide.
+    ''' All text on one slide is gathered into gatheredText and passed to extractEmails once per slide.
     ''' </summary>
     Private Sub countPowerPointFiles(ByRef oSlide As Object)
         ' A shape or cell whose properties cannot be read is skipped instead of aborting the
         ' slide.
         On Error Resume Next
-        WordP = ""
+        gatheredText = ""
 
         For shp = 1 To oSlide.Shapes.Count
             If oSlide.Shapes(shp).Type = 19 Then
@@ -19,27 +19,27 @@ Partial Public Class frmMain
                 For rIndx = 1 To oSlide.Shapes(shp).Table.Rows.Count
                     For cIndx = 1 To oSlide.Shapes(shp).Table.Columns.Count
                         'text of each cell
-                        WordP = WordP & " " & oSlide.Shapes(shp).Table.Cell(rIndx, cIndx).Shape.TextFrame.TextRange.Text
+                        gatheredText = gatheredText & " " & oSlide.Shapes(shp).Table.Cell(rIndx, cIndx).Shape.TextFrame.TextRange.Text
                     Next
                 Next
             End If
             If oSlide.Shapes(shp).HasTextFrame Then
                 If oSlide.Shapes(shp).TextFrame.HasText Then
-                    WordP = WordP & " " & oSlide.Shapes(shp).TextFrame.TextRange.Text
+                    gatheredText = gatheredText & " " & oSlide.Shapes(shp).TextFrame.TextRange.Text
                 End If
             End If
         Next
 
         SetText(lstFiles, G_Lvi.SubItems(3), "Searching Slide..." & oSlide.SlideIndex)
 
-        extractEmails(WordP)
+        extractEmails(gatheredText)
     End Sub
 
     Private Sub openAndCountPublisherFiles()
         resetCounters()
         Dim iPage As Integer
         Dim Shpe As Object
-        WordP = ""
+        gatheredText = ""
 
         Try
 
@@ -56,18 +56,18 @@ Partial Public Class frmMain
 
             ' Each page's text is gathered and searched on its own.
             For iPage = 1 To oPub.ActiveDocument.Pages.Count
-                WordP = ""
+                gatheredText = ""
                 For Each Shpe In oPub.ActiveDocument.Pages(iPage).Shapes
                     If Shpe.Type = 1 Or Shpe.Type = 17 Then
-                        WordP = WordP & " " & Shpe.TextFrame.TextRange.Text
+                        gatheredText = gatheredText & " " & Shpe.TextFrame.TextRange.Text
                     End If
                     ' These shapes carry their text in TextEffect rather than TextFrame.
                     If Shpe.Type = 15 Then
-                        WordP = WordP & " " & Shpe.TextEffect.Text
+                        gatheredText = gatheredText & " " & Shpe.TextEffect.Text
                     End If
                 Next Shpe
                 SetText(lstFiles, G_Lvi.SubItems(3), "Searching Page..." & iPage)
-                extractEmails(WordP)
+                extractEmails(gatheredText)
             Next iPage
             releaseObjects()
         Catch ex As Exception
@@ -82,7 +82,7 @@ Partial Public Class frmMain
         Dim pageCounter As Integer
         Dim strEml As String
         strEml = ""
-        WordP = ""
+        gatheredText = ""
         resetCounters()
         ' The stripper is created once and reused for every PDF, so start and end pages must be
         ' set for each chunk.
@@ -153,7 +153,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub resetCounters()
-        WordP = 0
+        gatheredText = 0
         LineP = 0
         PageP = 0
         CharsP = 0
@@ -261,9 +261,9 @@ Partial Public Class frmMain
     Private Sub mnuSaveOption_Click(sender As Object, e As EventArgs) Handles mnuSaveOption.Click
 
         If TabControl2.SelectedIndex = 0 Then
-            clrAllEmails(lstEmailList, "Emails")
+            clearResultList(lstEmailList, "Emails")
         Else
-            clrAllEmails(lstPhoneList, "Phone Numbers")
+            clearResultList(lstPhoneList, "Phone Numbers")
         End If
     End Sub
 
@@ -303,7 +303,7 @@ Partial Public Class frmMain
 
         mnuDeactivate.Visible = GlobalVariables.IsRegistered
         cmbLoadOnly.SelectedIndex = 0
-        CheckResitered()
+        CheckRegistered()
         lblTotalNumbers.Text = 0
         lblUniqueEmails.Text = 0
         lblTotalEmails.Text = 0
@@ -318,7 +318,7 @@ Partial Public Class frmMain
         propInfo.SetValue(lstEmailList, True, Nothing)
     End Sub
 
-    Private Sub CheckResitered()
+    Private Sub CheckRegistered()
         ' Unregistered users keep the designer visibility of the buy and activate controls.
         If GlobalVariables.IsRegistered = True Then
             mnuRegister.Visible = False

@@ -23,7 +23,7 @@ Partial Public Class frmMain
     Dim dupEmails_perFile As Long = 0
     Dim AllEmails_perFile As Object = 0
     Dim FileToProcess As String = ""
-    Dim FileExtenstion As String = ""
+    Dim FileExtension As String = ""
     Dim statusCurrent As String = "Loading Files..."
     Dim oneFile As Boolean = False
     Dim fileCounter As Int32 = 1
@@ -70,11 +70,11 @@ Partial Public Class frmMain
 
     Dim filterButton As Boolean = False
 
-    Dim emarrcout As Int32 = 0
+    Dim emailArrIndex As Int32 = 0
     Dim i As Int32 = 0
-    Dim lststr As String = ""
+    Dim emailToAdd As String = ""
     Dim item_count As Int32 = 0
-    Dim lststring As String = ""
+    Dim listedNumber As String = ""
 
     Public Sub New()
         InitializeComponent()

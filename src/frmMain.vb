@@ -39,7 +39,7 @@ Partial Public Class frmMain
     ''' interop types are needed at compile time.
     ''' </summary>
     Private oWord As Object
-    Private chkExt As String
+    Private fileExt As String
     Private oExcel As Object
     Private oPPT As Object
     Private oPDF As Object
@@ -55,7 +55,7 @@ Partial Public Class frmMain
     Dim delChars As Double
     Dim delCharsSp As Double
     Dim delAmount As Double
-    Dim WordP As String
+    Dim gatheredText As String
     Dim LineP As String
     Dim PageP As String
     Dim CharsSpP As String
@@ -67,7 +67,7 @@ Partial Public Class frmMain
     Dim totChars As Double
     Private AllUniqueEmailLst As Dictionary(Of String, String)
     Private G_Lvi As ListViewItem ' Grobal ListView Item
-    Private oDocTemp As Object
+    Private oWordTemp As Object
     Private procName() As Process ' Find Running Prosses
     Private procCount As Integer ' Running Prosses Counter
     Private strFileNames() As String
@@ -76,7 +76,7 @@ Partial Public Class frmMain
     ''' A MatchCollection is filled lazily: reading Count or the last item runs the regular
     ''' expression over the whole input.
     ''' </summary>
-    Dim matchs As MatchCollection
+    Dim foundMatches As MatchCollection
 
     ''' <summary>
     ''' An array declared without bounds is Nothing until ReDim or assignment; UBound or Length on
@@ -85,15 +85,15 @@ Partial Public Class frmMain
     Dim emails() As String
     Dim emailArr() As String
     Dim s As String
-    Dim del As String
-    Dim filt As String
+    Dim saveDelimiter As String
+    Dim savePath As String
     ''' <summary>
     ''' StreamWriter buffers its output, so text reaches the file only on Flush, Close or Dispose,
     ''' and the file stays open while the writer does.
     ''' </summary>
     Private sw As StreamWriter
     Dim fileInputString As String
-    Private strin As String
+    Private rowText As String
     ''' <summary>
     ''' Nothing until a StringBuilder is assigned; Append before that throws NullReferenceException.
     ''' </summary>
