@@ -26,8 +26,7 @@ Public Class filters
         If keep_t_numbercontains.Text <> "" Or keep_t_digitnumber.Text <> "" Or keep_t_startwith.Text <> "" Or keep_t_endwith.Text <> "" Or rem_t_numbercontains.Text <> "" Or rem_t_numbercontains.Text <> "" Or rem_t_startwith.Text <> "" Or rem_t_endwith.Text <> "" Or rem_t_digitnumber.Text <> "" Then
             Dim delimiter As String() = {","}
             Dim NTakeList As String()
-            Dim s, x As String
-            s = keep_t_digitnumber.Text
+            Dim x As String
             If keep_t_digitnumber.Text <> "" Then
                 ' Split example: "10, 12,,13" gives "10", " 12", "13"; empty pieces are dropped
                 ' but spaces are kept.

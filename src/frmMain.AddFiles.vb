@@ -45,8 +45,6 @@ Partial Public Class frmMain
         Dim fName, ext, MyStringFirstTwoChars As String
         x = strFileNames.Length - 1
         NumOfRow = 0
-        Dim MyCount As Integer = 0
-        MyCount = lstFiles.Items.Count
         For i = 0 To x
             If stopPro = True Then
                 Exit For
@@ -84,7 +82,6 @@ Partial Public Class frmMain
                 Else
                     chkOffice = False
                 End If
-                MyCount += 1
             End If
 
         Next
@@ -181,7 +178,7 @@ Partial Public Class frmMain
             End If
             If lstEmailList.Items.Count > 0 Then
                 Dim res As System.Windows.Forms.DialogResult
-                res = CType(MsgBox("Do You Want To Save Your Extracted Emails", MsgBoxStyle.YesNo), System.Windows.Forms.DialogResult)
+                res = MsgBox("Do You Want To Save Your Extracted Emails", MsgBoxStyle.YesNo)
                 If res = Windows.Forms.DialogResult.Yes Then
                     ' Saving needs a registered copy. Choosing to register keeps the list.
                     ' Declining clears it unsaved.
@@ -211,7 +208,7 @@ Partial Public Class frmMain
             End If
             If lstPhoneList.Items.Count > 0 Then
                 Dim res As System.Windows.Forms.DialogResult
-                res = CType(MsgBox("Do You Want To Save Your Extracted Numbers", MsgBoxStyle.YesNo), System.Windows.Forms.DialogResult)
+                res = MsgBox("Do You Want To Save Your Extracted Numbers", MsgBoxStyle.YesNo)
                 If res = Windows.Forms.DialogResult.Yes Then
                     If GlobalVariables.IsRegistered = False Then
                         Dim result As DialogResult = MessageBox.Show("You are not registered user. Results can be saved after registration." & vbNewLine & "Please purchase the activation key." & vbNewLine & "Do you want to register now ?", "Regitration Required", MessageBoxButtons.YesNo, MessageBoxIcon.Information)

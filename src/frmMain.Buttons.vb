@@ -191,7 +191,6 @@ Partial Public Class frmMain
         AllNumbersList.Clear()
         NumOfRow = 0
         AllEmails_perFile = 0
-        AllEmails_perFile = 0
         ' Cancel aborts the start. No, or declining to register, falls through: both result lists
         ' are cleared and their contents are lost.
         If lstEmailList.Items.Count >= 1 Or lstPhoneList.Items.Count >= 1 Then
@@ -268,7 +267,6 @@ Partial Public Class frmMain
         MsgBox(str + " list is empty!", MsgBoxStyle.Critical, str + " Emails List")
     End Sub
     Private Sub Save_button_Click(sender As Object, e As EventArgs) Handles Save_button.Click
-        Dim objFrmSave As New frmSave
         If IsRegistered = True Then
             If TabControl2.SelectedIndex = 0 Then
                 If lstEmailList.Items.Count = 0 Then
@@ -341,14 +339,13 @@ Partial Public Class frmMain
             frmFilter.txtContains.Text = ""
             frmFilter.txtNotContains.Text = ""
             If lstEmailList.InvokeRequired Then lstEmailList.Invoke(New MethodInvoker(AddressOf clear))
-            Dim s As Integer = 0
 
-            For Each s1 In AllEmailLst
+            For Each collectedEmail In AllEmailLst
                 ' itemsCount1 equals iList.Count before each Add, so Item(itemsCount1) is the new
                 ' item. addRange keeps this true by replacing the list and zeroing the counter.
                 ' itemsCount2 is the running row number and is not reset here.
                 iList.Add(New ListViewItem(itemsCount2 + 1))
-                iList.Item(itemsCount1).SubItems.Add(s1)
+                iList.Item(itemsCount1).SubItems.Add(collectedEmail)
 
 
                 itemsCount1 += 1
@@ -533,7 +530,7 @@ Partial Public Class frmMain
             lstEmailList.Items.AddRange(iList.ToArray)
             lstEmailList.Items(lstEmailList.Items.Count - 1).EnsureVisible()
             iList = New List(Of ListViewItem)
-            itn = 0
+            bufferedRows = 0
         Catch ex As Exception
 
         End Try
@@ -554,18 +551,17 @@ Partial Public Class frmMain
             Me.Invoke(objaddlstemails, New Object() {des_ctrl, i, email})
         Else
             Try
-                ' Rows are buffered and added to the control 100 at a time. itn is the position
-                ' within the buffer and it is the running row number. Rows after the last full
-                ' batch stay in iList until flushFilteredEmails flushes them.
-                iList.Add(New ListViewItem(it + 1))
-                iList.Item(itn).SubItems.Add(email)
-                Dim c As Integer = iList.Count - 1
-                itn += 1
-                it += 1
-                If itn = 100 Then
+                ' Rows are buffered and added to the control 100 at a time. bufferedRows is the
+                ' position within the buffer and filteredRow is the running row number. Rows after the
+                ' last full batch stay in iList until flushFilteredEmails flushes them.
+                iList.Add(New ListViewItem(filteredRow + 1))
+                iList.Item(bufferedRows).SubItems.Add(email)
+                bufferedRows += 1
+                filteredRow += 1
+                If bufferedRows = 100 Then
                     des_ctrl.Items.AddRange(iList.ToArray)
                     des_ctrl.Items(des_ctrl.Items.Count - 1).EnsureVisible()
-                    itn = 0
+                    bufferedRows = 0
                     iList = New List(Of ListViewItem)
                 End If
                 ' The total label shows the caller's index plus one, not the number of rows added

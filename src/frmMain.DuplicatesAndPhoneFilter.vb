@@ -220,22 +220,22 @@ Partial Public Class frmMain
 
         ' Filtering works on a copy. AllNumbersList stays whole so the count test before
         ' repainting can tell whether anything was dropped.
-        Dim numtoRemove As New List(Of String)
-        numtoRemove.AddRange(AllNumbersList)
+        Dim numbersLeft As New List(Of String)
+        numbersLeft.AddRange(AllNumbersList)
 
         Dim i, j As Integer
         Dim tempStr As String
 
         i = 0 : j = 0
         Dim Total As Integer
-        ' Total tracks the current length of numtoRemove and is decremented on every removal.
+        ' Total tracks the current length of numbersLeft and is decremented on every removal.
         Total = AllNumbersList.Count
 
         If rem_digitcounts.Count > 0 Then
 
             While i < Total
                 Application.DoEvents()
-                tempStr = numtoRemove(i)
+                tempStr = numbersLeft(i)
                 ' Commas, slashes, hyphens, parentheses and spaces are stripped before the digit
                 ' count is taken. For example, "(555) 123-4567" becomes "5551234567", which has
                 ' length 10.
@@ -243,7 +243,7 @@ Partial Public Class frmMain
 
                 ' On a removal, i is not advanced, because the next number shifts into slot i.
                 If rem_digitcounts.Contains(tempStr.Length) Then
-                    numtoRemove.Remove(numtoRemove(i))
+                    numbersLeft.Remove(numbersLeft(i))
                     Total -= 1
                 Else
                     i += 1
@@ -259,10 +259,10 @@ Partial Public Class frmMain
         If rem_startwith.Count > 0 Then
             While i < Total
                 Application.DoEvents()
-                tempStr = numtoRemove(i)
+                tempStr = numbersLeft(i)
                 For Each tempData As String In rem_startwith
                     If tempStr.StartsWith(tempData) = True Then
-                        numtoRemove.RemoveAt(i)
+                        numbersLeft.RemoveAt(i)
                         Total -= 1
                         i -= 1
                         ' A number is removed at most once, however many rules it matches.
@@ -277,10 +277,10 @@ Partial Public Class frmMain
         If rem_endwith.Count > 0 Then
             While i < Total
                 Application.DoEvents()
-                tempStr = numtoRemove(i)
+                tempStr = numbersLeft(i)
                 For Each tempData As String In rem_endwith
                     If tempStr.EndsWith(tempData) = True Then
-                        numtoRemove.Remove(tempStr)
+                        numbersLeft.Remove(tempStr)
                         Total -= 1
                         i -= 1
                         Exit For
@@ -296,10 +296,10 @@ Partial Public Class frmMain
         If rem_stringwithin.Count > 0 Then
             While i < Total
                 Application.DoEvents()
-                tempStr = numtoRemove(i)
+                tempStr = numbersLeft(i)
                 For Each tempData As String In rem_stringwithin
                     If tempStr.IndexOf(tempData) >= 0 Then
-                        numtoRemove.Remove(tempStr)
+                        numbersLeft.Remove(tempStr)
                         Total -= 1
                         i -= 1
                         Exit For
@@ -309,7 +309,7 @@ Partial Public Class frmMain
             End While
         End If
 
-        ' Keep rules move matches out of numtoRemove into tempList. A number taken by an earlier
+        ' Keep rules move matches out of numbersLeft into tempList. A number taken by an earlier
         ' keep pass is never tested by a later one, so the list order follows the pass order:
         ' digit count, prefix, suffix, contains.
         Dim tempList As New List(Of String)
@@ -322,12 +322,12 @@ Partial Public Class frmMain
 
             While i < Total
                 Application.DoEvents()
-                tempStr = numtoRemove(i)
+                tempStr = numbersLeft(i)
                 tempStr = System.Text.RegularExpressions.Regex.Replace(tempStr, "[\,\/\-\(\)\ ]+", "")
 
                 If keep_digitcounts.Contains(tempStr.Length) Then
-                    tempList.Add(numtoRemove(i))
-                    numtoRemove.RemoveAt(i)
+                    tempList.Add(numbersLeft(i))
+                    numbersLeft.RemoveAt(i)
                     Total -= 1
                 Else
                     i += 1
@@ -342,11 +342,11 @@ Partial Public Class frmMain
 
             While i < Total
                 Application.DoEvents()
-                tempStr = numtoRemove(i)
+                tempStr = numbersLeft(i)
                 For Each tempData As String In keep_startwith
                     If tempStr.StartsWith(tempData) = True Then
                         tempList.Add(tempStr)
-                        numtoRemove.Remove(tempStr)
+                        numbersLeft.Remove(tempStr)
                         Total -= 1
                         i -= 1
                         Exit For
@@ -363,12 +363,12 @@ Partial Public Class frmMain
 
             While i < Total
                 Application.DoEvents()
-                tempStr = numtoRemove(i)
+                tempStr = numbersLeft(i)
 
                 For Each tempData As String In keep_endwith
                     If tempStr.EndsWith(tempData) = True Then
                         tempList.Add(tempStr)
-                        numtoRemove.Remove(tempStr)
+                        numbersLeft.Remove(tempStr)
                         Total -= 1
                         i -= 1
                         Exit For
@@ -387,11 +387,11 @@ Partial Public Class frmMain
 
             While i < Total
                 Application.DoEvents()
-                tempStr = numtoRemove(i)
+                tempStr = numbersLeft(i)
                 For Each tempData As String In keep_stringwithin
                     If tempStr.IndexOf(tempData) >= 0 Then
                         tempList.Add(tempStr)
-                        numtoRemove.Remove(tempStr)
+                        numbersLeft.Remove(tempStr)
                         Total -= 1
                         i -= 1
                         Exit For
@@ -405,12 +405,12 @@ Partial Public Class frmMain
 
         ' With no keep rules, the result is everything that survived the remove rules.
         If tofill = False And tempList.Count = 0 Then
-            tempList.AddRange(numtoRemove)
+            tempList.AddRange(numbersLeft)
         End If
 
         ' The list is repainted when something was dropped, or when nothing was dropped but the
         ' view shows a different count than the full list.
-        If numtoRemove.Count < AllNumbersList.Count Or (numtoRemove.Count = AllNumbersList.Count And numtoRemove.Count <> lstPhoneList.Items.Count) Then
+        If numbersLeft.Count < AllNumbersList.Count Or (numbersLeft.Count = AllNumbersList.Count And numbersLeft.Count <> lstPhoneList.Items.Count) Then
 
             lstPhoneList.Items.Clear()
             Dim tempcnt As Integer = 1
@@ -427,7 +427,7 @@ Partial Public Class frmMain
             lstPhoneList.Items(lstPhoneList.Items.Count - 1).EnsureVisible()
             lstRange = Nothing
         End If
-        numtoRemove = Nothing
+        numbersLeft = Nothing
         tempList = Nothing
     End Sub
 

@@ -8,8 +8,8 @@ Partial Public Class frmMain
     Public Sub FilterEmailEndings()
         AllEmailLst.Clear()
         filterButton = True
-        it = 0
-        itn = 0
+        filteredRow = 0
+        bufferedRows = 0
         stopPro = False
 
         emailArrIndex = 0
@@ -57,7 +57,6 @@ NextContain:
                 Dim strContainsNotAll As String = frmFilter.notcontain
                 Dim sepa() As String = New String() {",", " ", vbCrLf, vbCr, vbLf}
                 Dim strContainsNot() As String = strContainsNotAll.Split(sepa, StringSplitOptions.RemoveEmptyEntries)
-                Dim coun As Integer = 0
                 ' An address is listed as soon as one keyword is not its ending. It is dropped
                 ' only when it ends with every keyword; with a single keyword, this drops the
                 ' addresses ending with it.
@@ -120,8 +119,8 @@ NextContainNot:
     Public Sub FilterListedEmails()
         AllEmailLst.Clear()
         filterButton = True
-        it = 0
-        itn = 0
+        filteredRow = 0
+        bufferedRows = 0
         stopPro = False
 
         emailArrIndex = 0
@@ -180,7 +179,7 @@ NextContainNot:
             EmptyMsg("Emails")
             Exit Sub
         End If
-        it = 0
+        filteredRow = 0
         stopPro = False
         bool = False
         file_count = lstEmailList.Items.Count
@@ -201,8 +200,6 @@ NextContainNot:
             Dim sepa() As String = New String() {",", " ", vbCrLf, vbCr, vbLf}
             Dim strContains() As String = strContainsAll.Split(sepa, StringSplitOptions.RemoveEmptyEntries)
             Dim strContainsNot() As String = strContainsNotAll.Split(sepa, StringSplitOptions.RemoveEmptyEntries)
-            Dim lst2 As New List(Of String)
-            Dim itemscout = 0
             ' Reads the saved copy in AllEmailLst, not the ListView, because the view was cleared
             ' just before.
             For Each s In AllEmailLst
@@ -432,9 +429,6 @@ NextContainNot:
             ' contents.
             sw = My.Computer.FileSystem.OpenTextFileWriter(tempfilename, True)
 
-            Dim cou As Integer = lstList.Items.Count
-            Dim colu As Integer = 0
-            Dim ItemArr(0 To cou) As String
             stb = New System.Text.StringBuilder
             ' Without file names, each line is "index , address". With them, writeRowWithFile adds the
             ' file column when the row has one.

@@ -68,7 +68,6 @@ Partial Public Class frmMain
             Else : choosefallsub = DirectoryOption.TopDirectoryOnly
             End If
             Application.DoEvents()
-            Dim allfiles As New List(Of String)
             Dim lblFolderText As String = frmSearch_load.lblSelectedDir.Text
             strFileNames = GetFiles(lblFolderText, fileExtensions.Replace(",", ";"), choosefallsub)
             Application.DoEvents()
@@ -257,7 +256,6 @@ Partial Public Class frmMain
         AlldupEmailsCount = 0
         AllUniqueEmailLst = New Dictionary(Of String, String)
         AllEmailLst.Clear()
-        Dim ctr As Integer = 0
         ' Read once per run, so changing the checkbox during a run has no effect until the next
         ' run.
         removeDuplicate = chkRemDups.Checked
@@ -336,7 +334,6 @@ Partial Public Class frmMain
             If FileExtension <> ".do" And FileExtension <> ".rt" And FileExtension <> ".xl" And FileExtension <> ".pp" And FileExtension <> ".pu" And FileExtension <> ".pd" Then
                 txtTemp.Text = ""
                 Try
-                    Dim AllnumbersCount As Integer = 0
                     If Me.DetectEncoding(FileToProcess) = "Unicode" Then
                         txtTemp.LoadFile(FileToProcess, RichTextBoxStreamType.UnicodePlainText)
                     Else
@@ -391,7 +388,7 @@ Partial Public Class frmMain
 
     Sub selectTabsPage(ByVal tab As Object, ByVal i As Integer)
         If tab.InvokeRequired Then
-            Dim d As New addPhoneList(AddressOf selectTabsPage)
+            Dim d As New selectTabPage(AddressOf selectTabsPage)
             ' Re-enters this method on the UI thread with the same arguments.
             Me.Invoke(d, New Object() {tab, i})
         Else

@@ -20,10 +20,9 @@ Partial Public Class frmMain
         My.Forms.frmSave.chkSaveFileName.Enabled = True
         UniqueNumbersList.Clear()
         Dim d As AddIteminListPhone
-        Dim i, j, k As Integer
+        Dim i, j As Integer
         Dim lviArr As List(Of ListViewItem)
         Dim lastIndex, batchSize, batchNo As Integer
-        Dim strTemp As String
         Dim totalCount As Integer
         Dim strValue As String
         ' Called from a worker thread, this re-enters itself on the UI thread with the same
@@ -33,10 +32,8 @@ Partial Public Class frmMain
             Me.Invoke(d, New Object() {des_ctrl, oVariant})
         Else
             lviArr = New List(Of ListViewItem)
-            strTemp = ""
             strValue = ""
             i = 0
-            k = 0
             batchSize = 0
             ' Row numbers continue from the rows already listed, so numbering runs on across
             ' files.
@@ -146,10 +143,9 @@ Partial Public Class frmMain
         ' email with the file it first came from.
         AllEmailLst.Clear()
         Dim d As AddIteminList
-        Dim i, j, k As Integer
+        Dim i, j As Integer
         Dim lviArr As List(Of ListViewItem)
         Dim lastIndex, batchSize, batchNo As Integer
-        Dim strTemp As String
         Dim totalCount As Integer
         Dim strEmail As String
         If des_ctrl.InvokeRequired Then
@@ -157,10 +153,8 @@ Partial Public Class frmMain
             Me.Invoke(d, New Object() {des_ctrl, oVariant})
         Else
             lviArr = New List(Of ListViewItem)
-            strTemp = ""
             strEmail = ""
             i = 0
-            k = 0
             batchSize = 0
             lastIndex = des_ctrl.Items.count
             batchNo = 0

@@ -43,7 +43,7 @@ Partial Public Class frmMain
     End Sub
     Public Sub addListRows(ByVal des_ctrl As Object, ByVal oVar As Object)
         If des_ctrl.InvokeRequired Then
-            Dim d As New addPhoneList(AddressOf addListRows)
+            Dim d As New addListRow(AddressOf addListRows)
             Me.Invoke(d, New Object() {des_ctrl, oVar})
         Else
             Try

@@ -11,7 +11,7 @@ Partial Public Class frmMain
     Public Delegate Sub GetAndLoadText(des_ctrl As RichTextBox, Filename As String)
     Public Delegate Sub GetControlObj(iControl As ListView, lstKeys As String, subIndex As Integer, textStr As Double)
     Public Delegate Sub SetControlText(iControl As Object, temp As Object, text As String)
-    Public Delegate Sub addPhoneList(des_ctrl As Object, oVar As Object)
+    Public Delegate Sub addListRow(des_ctrl As Object, oVar As Object)
     Public Delegate Sub addlstemails(des_ctrl As Object, i As Integer, email As String)
     Private Delegate Sub dele()
     Public Delegate Sub inserting(ls As Object)
@@ -25,12 +25,12 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub NumberFilter(lstNumber As ListView, lstColumn As Integer, NumDigit As List(Of Integer), NumStart As List(Of String), NumEnd As List(Of String), NumContain As List(Of String), RnumDigit As List(Of Integer), RnumStart As List(Of String), RnumEnd As List(Of String), RnumContain As List(Of String))
 
-        Dim EmailList As New List(Of String)
+        Dim NumberList As New List(Of String)
         Dim status As Boolean = False
         listedNumber = ""
         counter = 0
 
-        ' Only the drop rules copy the ListView text into EmailList. With no drop rule, EmailList
+        ' Only the drop rules copy the ListView text into NumberList. With no drop rule, NumberList
         ' stays empty and the first keep rule below goes through removeKeeps on the ListView
         ' instead.
         If (RnumContain.Count <> 0) Or (RnumDigit.Count <> 0) Or (RnumEnd.Count <> 0) Or (RnumStart.Count <> 0) Then
@@ -39,17 +39,17 @@ Partial Public Class frmMain
                 ' Invoke runs the read on the ListView's thread, since this method also runs off
                 ' that thread.
                 lstNumber.Invoke(New MethodInvoker(AddressOf getLstString))
-                EmailList.Add(listedNumber)
+                NumberList.Add(listedNumber)
             Next
 
             If (RnumDigit.Count <> 0) Then
-                ' The For bound is read once, so after removals EmailList(i) throws once i passes
+                ' The For bound is read once, so after removals NumberList(i) throws once i passes
                 ' the shortened end. The Catch ends the loop there.
-                For i As Integer = 0 To EmailList.Count - 1
+                For i As Integer = 0 To NumberList.Count - 1
                     Try
                         For j As Integer = 0 To RnumDigit.Count - 1
-                            If (EmailList(i).Length = RnumDigit(j)) Then
-                                EmailList.RemoveAt(i)
+                            If (NumberList(i).Length = RnumDigit(j)) Then
+                                NumberList.RemoveAt(i)
                                 ' Steps back so the item that moved into slot i is tested on the
                                 ' next pass.
                                 i -= 1
@@ -65,11 +65,11 @@ Partial Public Class frmMain
             End If
 
             If (RnumContain.Count <> 0) Then
-                For i As Integer = 0 To EmailList.Count - 1
+                For i As Integer = 0 To NumberList.Count - 1
                     Try
                         For j As Integer = 0 To RnumContain.Count - 1
-                            If (EmailList(i).Contains(RnumContain(j))) Then
-                                EmailList.RemoveAt(i)
+                            If (NumberList(i).Contains(RnumContain(j))) Then
+                                NumberList.RemoveAt(i)
                                 i -= 1
                                 Exit For
                             End If
@@ -81,11 +81,11 @@ Partial Public Class frmMain
             End If
 
             If (RnumStart.Count <> 0) Then
-                For i As Integer = 0 To EmailList.Count - 1
+                For i As Integer = 0 To NumberList.Count - 1
                     Try
                         For j As Integer = 0 To RnumStart.Count - 1
-                            If (EmailList(i).StartsWith(RnumStart(j))) Then
-                                EmailList.RemoveAt(i)
+                            If (NumberList(i).StartsWith(RnumStart(j))) Then
+                                NumberList.RemoveAt(i)
                                 i -= 1
                                 Exit For
                             End If
@@ -97,11 +97,11 @@ Partial Public Class frmMain
             End If
 
             If (RnumEnd.Count <> 0) Then
-                For i As Integer = 0 To EmailList.Count - 1
+                For i As Integer = 0 To NumberList.Count - 1
                     Try
                         For j As Integer = 0 To RnumEnd.Count - 1
-                            If (EmailList(i).EndsWith(RnumEnd(j))) Then
-                                EmailList.RemoveAt(i)
+                            If (NumberList(i).EndsWith(RnumEnd(j))) Then
+                                NumberList.RemoveAt(i)
                                 i -= 1
                                 Exit For
                             End If
@@ -114,22 +114,22 @@ Partial Public Class frmMain
         End If
 
         If (NumDigit.Count <> 0) Or (NumContain.Count <> 0) Or (NumStart.Count <> 0) Or (NumEnd.Count <> 0) Then
-            ' EmailList holds what the drop rules left, even when they removed every number, or
+            ' NumberList holds what the drop rules left, even when they removed every number, or
             ' what an earlier keep rule kept. Only when neither has run does a rule read the
-            ' ListView through removeKeeps, which fills EmailList.
+            ' ListView through removeKeeps, which fills NumberList.
             Dim listed As Boolean = status
             status = True
-            If (EmailList.Count <> 0) Or listed Then
+            If (NumberList.Count <> 0) Or listed Then
                 If (NumDigit.Count <> 0) Then
-                    For i As Integer = 0 To EmailList.Count - 1
+                    For i As Integer = 0 To NumberList.Count - 1
                         Try
                             For j As Integer = 0 To NumDigit.Count - 1
                                 ' A number is kept when its length is one of the listed lengths,
                                 ' and removed once the last one has not matched. For example, with
                                 ' length 10, "5551234" (7 characters) is removed.
-                                If EmailList(i).Length = NumDigit(j) Then Exit For
+                                If NumberList(i).Length = NumDigit(j) Then Exit For
                                 If j = NumDigit.Count - 1 Then
-                                    EmailList.RemoveAt(i)
+                                    NumberList.RemoveAt(i)
                                     i -= 1
                                 End If
                             Next
@@ -144,23 +144,23 @@ Partial Public Class frmMain
                     For i As Integer = 0 To lstNumber.Items.Count - 1
                         For j As Integer = 0 To NumDigit.Count - 1
                             ' A number that one value keeps is not added again for another.
-                            Dim kept As Integer = EmailList.Count
-                            removeKeeps(lstNumber, i, NumDigit, j, EmailList, "Digit")
-                            If EmailList.Count > kept Then Exit For
+                            Dim kept As Integer = NumberList.Count
+                            removeKeeps(lstNumber, i, NumDigit, j, NumberList, "Digit")
+                            If NumberList.Count > kept Then Exit For
                         Next
                     Next
                 End If
             End If
 
 
-            If (EmailList.Count <> 0) Or listed Then
+            If (NumberList.Count <> 0) Or listed Then
                 If (NumContain.Count <> 0) Then
-                    For i As Integer = 0 To EmailList.Count - 1
+                    For i As Integer = 0 To NumberList.Count - 1
                         Try
                             For j As Integer = 0 To NumContain.Count - 1
-                                If EmailList(i).Contains(NumContain(j)) Then Exit For
+                                If NumberList(i).Contains(NumContain(j)) Then Exit For
                                 If j = NumContain.Count - 1 Then
-                                    EmailList.RemoveAt(i)
+                                    NumberList.RemoveAt(i)
                                     i -= 1
                                 End If
                             Next
@@ -174,22 +174,22 @@ Partial Public Class frmMain
                     listed = True
                     For i As Integer = 0 To lstNumber.Items.Count - 1
                         For j As Integer = 0 To NumContain.Count - 1
-                            Dim kept As Integer = EmailList.Count
-                            removeKeeps(lstNumber, i, NumContain, j, EmailList, "Contain")
-                            If EmailList.Count > kept Then Exit For
+                            Dim kept As Integer = NumberList.Count
+                            removeKeeps(lstNumber, i, NumContain, j, NumberList, "Contain")
+                            If NumberList.Count > kept Then Exit For
                         Next
                     Next
                 End If
             End If
 
-            If (EmailList.Count <> 0) Or listed Then
+            If (NumberList.Count <> 0) Or listed Then
                 If (NumStart.Count <> 0) Then
-                    For i As Integer = 0 To EmailList.Count - 1
+                    For i As Integer = 0 To NumberList.Count - 1
                         Try
                             For j As Integer = 0 To NumStart.Count - 1
-                                If EmailList(i).StartsWith(NumStart(j)) Then Exit For
+                                If NumberList(i).StartsWith(NumStart(j)) Then Exit For
                                 If j = NumStart.Count - 1 Then
-                                    EmailList.RemoveAt(i)
+                                    NumberList.RemoveAt(i)
                                     i -= 1
                                 End If
                             Next
@@ -203,21 +203,21 @@ Partial Public Class frmMain
                     listed = True
                     For i As Integer = 0 To lstNumber.Items.Count - 1
                         For j As Integer = 0 To NumStart.Count - 1
-                            Dim kept As Integer = EmailList.Count
-                            removeKeeps(lstNumber, i, NumStart, j, EmailList, "startWith")
-                            If EmailList.Count > kept Then Exit For
+                            Dim kept As Integer = NumberList.Count
+                            removeKeeps(lstNumber, i, NumStart, j, NumberList, "startWith")
+                            If NumberList.Count > kept Then Exit For
                         Next
                     Next
                 End If
             End If
-            If (EmailList.Count <> 0) Or listed Then
+            If (NumberList.Count <> 0) Or listed Then
                 If (NumEnd.Count <> 0) Then
-                    For i As Integer = 0 To EmailList.Count - 1
+                    For i As Integer = 0 To NumberList.Count - 1
                         Try
                             For j As Integer = 0 To NumEnd.Count - 1
-                                If EmailList(i).EndsWith(NumEnd(j)) Then Exit For
+                                If NumberList(i).EndsWith(NumEnd(j)) Then Exit For
                                 If j = NumEnd.Count - 1 Then
-                                    EmailList.RemoveAt(i)
+                                    NumberList.RemoveAt(i)
                                     i -= 1
                                 End If
                             Next
@@ -231,9 +231,9 @@ Partial Public Class frmMain
                     listed = True
                     For i As Integer = 0 To lstNumber.Items.Count - 1
                         For j As Integer = 0 To NumEnd.Count - 1
-                            Dim kept As Integer = EmailList.Count
-                            removeKeeps(lstNumber, i, NumEnd, j, EmailList, "endWith")
-                            If EmailList.Count > kept Then Exit For
+                            Dim kept As Integer = NumberList.Count
+                            removeKeeps(lstNumber, i, NumEnd, j, NumberList, "endWith")
+                            If NumberList.Count > kept Then Exit For
                         Next
                     Next
                 End If
@@ -246,10 +246,10 @@ Partial Public Class frmMain
             lstNumber.Invoke(New MethodInvoker(Sub() clearNums()))
             Dim values As New List(Of ListViewItem)
             Dim counters As Integer = 0
-            For i As Integer = 0 To EmailList.Count - 1
+            For i As Integer = 0 To NumberList.Count - 1
                 ' The first column holds the 1-based row number, and the number goes in a subitem.
                 values.Add(New ListViewItem(i + 1))
-                values(counters).SubItems.Add(EmailList(i))
+                values(counters).SubItems.Add(NumberList(i))
                 counters += 1
                 ' Rows are handed to FilterDeles in batches of 701. For example, 1500 numbers go
                 ' as 701, 701, then 98.

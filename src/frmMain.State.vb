@@ -51,7 +51,7 @@ Partial Public Class frmMain
     Public progOption As Boolean = False
     Dim file_count As Int32 = 0
     Dim allemail_list As Int32 = 0
-    Dim s1 As String = ""
+    Dim collectedEmail As String = ""
     Dim itemsCount1 As Integer = 0
     Dim itemsCount2 As Integer = 0
     Dim iList As New List(Of ListViewItem)
@@ -61,8 +61,8 @@ Partial Public Class frmMain
     ''' InitializeComponent builds this form's controls.
     ''' </summary>
     Dim frmpro As New frmprocessing
-    Dim it As Int32 = 0
-    Dim itn As Int32 = 0
+    Dim filteredRow As Int32 = 0
+    Dim bufferedRows As Int32 = 0
     Dim stopBool As Boolean = False
     Dim c As Int32 = 0
     Dim itemsCount As Int32 = 0
