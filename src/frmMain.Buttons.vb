@@ -82,8 +82,8 @@ Partial Public Class frmMain
     ''' Checking any single file type unchecks the "all files" and "load only" options. Unchecking
     ''' does nothing, so the handlers that clear other boxes cannot loop.
     ''' </summary>
-    Public Sub allFileOff(ByVal chkAll As CheckBox)
-        If chkAll.Checked Then
+    Public Sub allFileOff(ByVal chkType As CheckBox)
+        If chkType.Checked Then
             chkAllFilesSerOn.Checked = False
             chkLoadOnly.Checked = False
         End If

@@ -33,10 +33,10 @@ Partial Public Class frmMain
                 Dim strContains() As String = strContainsAll.Split(sepa, StringSplitOptions.RemoveEmptyEntries)
                 ' Keeps addresses that end with any listed keyword. If no keywords are entered,
                 ' nothing is listed.
-                For Each containNot In emailArr
+                For Each address In emailArr
                     For Each contain As String In strContains
-                        If containNot.EndsWith(contain) Then
-                            lst_emails(lstEmailList, i, containNot)
+                        If address.EndsWith(contain) Then
+                            lst_emails(lstEmailList, i, address)
                             i = i + 1
                             GoTo NextContain
                         End If
@@ -60,10 +60,10 @@ NextContain:
                 ' An address is listed as soon as one keyword is not its ending. It is dropped
                 ' only when it ends with every keyword; with a single keyword, this drops the
                 ' addresses ending with it.
-                For Each containNot In emailArr
+                For Each address In emailArr
                     For Each contain As String In strContainsNot
-                        If containNot.EndsWith(contain) = False Then
-                            lst_emails(lstEmailList, i, containNot)
+                        If address.EndsWith(contain) = False Then
+                            lst_emails(lstEmailList, i, address)
                             i = i + 1
                             GoTo NextContainNot
                         End If
@@ -461,7 +461,7 @@ NextContainNot:
     End Sub
     Private Sub queueSave_txtNewLine()
         If lstEmailList.InvokeRequired Then
-            Dim d As New dele(AddressOf queueSave_txtNewLine)
+            Dim d As New MethodInvoker(AddressOf queueSave_txtNewLine)
             Me.BeginInvoke(d)
         Else
             save_txtNewLine()

@@ -34,27 +34,27 @@ Partial Public Class frmMain
         loadAndSearchFiles()
     End Sub
     Public Sub listFolderFiles()
-        Dim fdir As String = frmSearch_load.lblSelectedDir.Text
-        Dim fallsub As Integer
+        Dim folder As String = frmSearch_load.lblSelectedDir.Text
+        Dim folderDepth As Integer
         If frmSearch_load.optAllDirectories.Checked = True Then
-            fallsub = DirectoryOption.AllDirectories
-        Else : fallsub = DirectoryOption.TopDirectoryOnly
+            folderDepth = DirectoryOption.AllDirectories
+        Else : folderDepth = DirectoryOption.TopDirectoryOnly
         End If
-        Dim t As String = frmSearch_load.extString
+        Dim extensions As String = frmSearch_load.extString
         ' The extension list is passed with semicolons in place of commas, for example
         ' "*.txt,*.doc" becomes "*.txt;*.doc".
-        strFileNames = GetFiles(fdir, t.Replace(",", ";"), fallsub)
+        strFileNames = GetFiles(folder, extensions.Replace(",", ";"), folderDepth)
     End Sub
 
     Public Sub listSelectedFolderFiles()
-        Dim perdir As String = frmSearch_load.lblSelectedDir.Text
+        Dim folder As String = frmSearch_load.lblSelectedDir.Text
         Dim fileExt As String = frmSearch_load.extString
-        Dim fallsubs As Integer
+        Dim folderDepth As Integer
         If frmSearch_load.optAllDirectories.Checked = True Then
-            fallsubs = DirectoryOption.AllDirectories
-        Else : fallsubs = DirectoryOption.TopDirectoryOnly
+            folderDepth = DirectoryOption.AllDirectories
+        Else : folderDepth = DirectoryOption.TopDirectoryOnly
         End If
-        strFileNames = GetFiles(perdir, fileExt.Replace(",", ";"), fallsubs)
+        strFileNames = GetFiles(folder, fileExt.Replace(",", ";"), folderDepth)
     End Sub
 
     Private Sub loadAndSearchFiles()
@@ -62,14 +62,14 @@ Partial Public Class frmMain
         stopPro = False
         If Directory.Exists(frmSearch_load.dir) Then
             Dim fileExtensions As String = frmSearch_load.extString
-            Dim choosefallsub As Integer
+            Dim folderDepth As Integer
             If frmSearch_load.optAllDirectories.Checked = True Then
-                choosefallsub = DirectoryOption.AllDirectories
-            Else : choosefallsub = DirectoryOption.TopDirectoryOnly
+                folderDepth = DirectoryOption.AllDirectories
+            Else : folderDepth = DirectoryOption.TopDirectoryOnly
             End If
             Application.DoEvents()
             Dim lblFolderText As String = frmSearch_load.lblSelectedDir.Text
-            strFileNames = GetFiles(lblFolderText, fileExtensions.Replace(",", ";"), choosefallsub)
+            strFileNames = GetFiles(lblFolderText, fileExtensions.Replace(",", ";"), folderDepth)
             Application.DoEvents()
 
             If strFileNames.Length > 0 Then
@@ -307,7 +307,7 @@ Partial Public Class frmMain
             ' is made on this value.
             FileExtension = Mid(Path.GetExtension(FileToProcess), 1, 3).ToLower
             G_Lvi = fLvi
-            fileExt = Path.GetExtension(FileToProcess).ToLower
+            fullExtension = Path.GetExtension(FileToProcess).ToLower
             fileCounter = G_Lvi.Index
             statusCurrent = "Processing..." & vbNewLine & fLvi.Text
 

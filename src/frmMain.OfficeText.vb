@@ -61,24 +61,24 @@ Partial Public Class frmMain
         tmpFolder = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
 
 
-        Dim TempF As String
-        TempF = tmpFolder & "\temp1.txt"
+        Dim tempFile As String
+        tempFile = tmpFolder & "\temp1.txt"
         For x = 1 To oExcel.ActiveWorkbook.Sheets.Count
             gatheredText = ""
-            Dim FF As String
-            FF = tmpFolder & "\"
-            Dim FF1 As String
-            FF1 = FF & oExcel.Sheets(x).Name & ".txt"
+            Dim sheetFolder As String
+            sheetFolder = tmpFolder & "\"
+            Dim sheetFile As String
+            sheetFile = sheetFolder & oExcel.Sheets(x).Name & ".txt"
             ' The sheet is written to a text file named after it, so its cell contents can be read
             ' as plain text.
-            oExcel.Sheets(x).SaveAs(Filename:=FF1, FileFormat:=42, CreateBackup:=False)
+            oExcel.Sheets(x).SaveAs(Filename:=sheetFile, FileFormat:=42, CreateBackup:=False)
             ' Saving again under a fixed name makes temp1.txt the workbook's current file, so the
             ' sheet file can be deleted after reading.
-            oExcel.Sheets(x).SaveAs(Filename:=TempF, FileFormat:=42, CreateBackup:=False)
+            oExcel.Sheets(x).SaveAs(Filename:=tempFile, FileFormat:=42, CreateBackup:=False)
 
             ' If reading fails, only shape text is searched for this sheet.
             Try
-                gatheredText = File.ReadAllText(FF1)
+                gatheredText = File.ReadAllText(sheetFile)
             Catch ex As Exception
 
             End Try
@@ -103,7 +103,7 @@ Partial Public Class frmMain
             SetText(lstFiles, G_Lvi.SubItems(3), "Searching Sheet..." & x)
 
             extractEmails(gatheredText)
-            IO.File.Delete(FF1)
+            IO.File.Delete(sheetFile)
         Next
     End Sub
 

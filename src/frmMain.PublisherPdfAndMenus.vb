@@ -144,7 +144,7 @@ Partial Public Class frmMain
     Private Sub SetTextInList(ByVal iControl As ListView, ByVal lstKeys As String,
                               ByVal subIndex As Integer, ByVal textStr As Double)
         If iControl.InvokeRequired Then
-            Dim d As New GetControlObj(AddressOf SetTextInList)
+            Dim d As New SetListText(AddressOf SetTextInList)
             Me.Invoke(d, New Object() {iControl, lstKeys, subIndex, textStr})
         Else
             ' Items(key) returns Nothing for an unknown key, so lstKeys must match an existing

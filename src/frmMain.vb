@@ -39,7 +39,7 @@ Partial Public Class frmMain
     ''' interop types are needed at compile time.
     ''' </summary>
     Private oWord As Object
-    Private fileExt As String
+    Private fullExtension As String
     Private oExcel As Object
     Private oPPT As Object
     Private oPDF As Object
