@@ -45,7 +45,7 @@ Partial Public Class frmMain
                 ' name and the full path (the dictionary value).
                 lstRange.Add(New ListViewItem(countr))
                 lstRange.Item(i).SubItems.Add(kvp.Key)
-                lstRange.Item(i).SubItems.Add((Path.GetFileName(kvp.Value)))
+                lstRange.Item(i).SubItems.Add(Path.GetFileName(kvp.Value))
                 lstRange.Item(i).SubItems.Add(kvp.Value)
                 i += 1
                 countr += 1
@@ -71,8 +71,6 @@ Partial Public Class frmMain
 
     Private Sub mnuSaveReport_Click(sender As System.Object, e As System.EventArgs) Handles mnuSaveReport.Click
         mnuPreviewReport.PerformClick()
-        Exit Sub
-
     End Sub
 
     Private Sub SaveEmailsCall()
@@ -84,9 +82,6 @@ Partial Public Class frmMain
             Exit Sub
         End If
         saveDirect("", "Comma Seperated File (*.csv) |*.csv|Text File Line Delimited(*.txt) |*.txt|Text File Tab Delimited (*.txt) |*.txt")
-        Exit Sub
-
-
     End Sub
 
     Private Sub mnuDeactivate_Click(sender As System.Object, e As System.EventArgs) Handles mnuDeactivate.Click

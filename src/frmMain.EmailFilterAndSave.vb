@@ -220,7 +220,7 @@ NextContainNot:
     ''' assumes the view holds exactly itemsCount rows when this runs.
     ''' </summary>
     Public Sub add_eml()
-        lstEmailList.Items.Add((itemsCount + 1))
+        lstEmailList.Items.Add(itemsCount + 1)
         lstEmailList.Items(itemsCount).SubItems.Add(emailToAdd)
         lstEmailList.Items(itemsCount).EnsureVisible()
         itemsCount = itemsCount + 1
@@ -362,7 +362,7 @@ NextContainNot:
     Sub insertings(ByVal ls As ListView)
         If ls.InvokeRequired Then
             Dim d As New inserting(AddressOf readRowText)
-            Me.Invoke(d, New Object() {(ls)})
+            Me.Invoke(d, New Object() {ls})
         End If
         sw.WriteLine(rowText)
     End Sub
