@@ -48,13 +48,13 @@ Partial Public Class frmMain
 
     Public Sub listSelectedFolderFiles()
         Dim folder As String = frmSearch_load.lblSelectedDir.Text
-        Dim fileExt As String = frmSearch_load.extString
+        Dim extensions As String = frmSearch_load.extString
         Dim folderDepth As Integer
         If frmSearch_load.optAllDirectories.Checked = True Then
             folderDepth = DirectoryOption.AllDirectories
         Else : folderDepth = DirectoryOption.TopDirectoryOnly
         End If
-        strFileNames = GetFiles(folder, fileExt.Replace(",", ";"), folderDepth)
+        strFileNames = GetFiles(folder, extensions.Replace(",", ";"), folderDepth)
     End Sub
 
     Private Sub loadAndSearchFiles()
