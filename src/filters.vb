@@ -24,13 +24,13 @@ Public Class filters
         ' One non-empty box is enough; a box holding only commas passes this check but adds no
         ' entries.
         If keep_t_numbercontains.Text <> "" Or keep_t_digitnumber.Text <> "" Or keep_t_startwith.Text <> "" Or keep_t_endwith.Text <> "" Or rem_t_numbercontains.Text <> "" Or rem_t_numbercontains.Text <> "" Or rem_t_startwith.Text <> "" Or rem_t_endwith.Text <> "" Or rem_t_digitnumber.Text <> "" Then
-            Dim delimiter As String() = {","}
+            Dim delimeter As String() = {","}
             Dim NTakeList As String()
             Dim x As String
             If keep_t_digitnumber.Text <> "" Then
                 ' Split example: "10, 12,,13" gives "10", " 12", "13"; empty pieces are dropped
                 ' but spaces are kept.
-                NTakeList = keep_t_digitnumber.Text.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
+                NTakeList = keep_t_digitnumber.Text.Split(delimeter, StringSplitOptions.RemoveEmptyEntries)
                 For Each x In NTakeList
                     ' Entries are appended and the lists are never cleared here, so applying twice
                     ' adds each value again.
@@ -39,19 +39,19 @@ Public Class filters
             End If
             
             If keep_t_numbercontains.Text <> "" Then
-                NTakeList = keep_t_numbercontains.Text.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
+                NTakeList = keep_t_numbercontains.Text.Split(delimeter, StringSplitOptions.RemoveEmptyEntries)
                 For Each x In NTakeList
                     frmMain.strContain.Add(x)
                 Next
             End If
             If keep_t_startwith.Text <> "" Then
-                NTakeList = keep_t_startwith.Text.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
+                NTakeList = keep_t_startwith.Text.Split(delimeter, StringSplitOptions.RemoveEmptyEntries)
                 For Each x In NTakeList
                     frmMain.strStart.Add(x)
                 Next
             End If
             If keep_t_endwith.Text <> "" Then
-                NTakeList = keep_t_endwith.Text.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
+                NTakeList = keep_t_endwith.Text.Split(delimeter, StringSplitOptions.RemoveEmptyEntries)
                 For Each x In NTakeList
                     frmMain.strEnd.Add(x)
                 Next
@@ -59,25 +59,25 @@ Public Class filters
 
 
             If rem_t_numbercontains.Text <> "" Then
-                NTakeList = rem_t_numbercontains.Text.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
+                NTakeList = rem_t_numbercontains.Text.Split(delimeter, StringSplitOptions.RemoveEmptyEntries)
                 For Each x In NTakeList
                     frmMain.RstrContain.Add(x)
                 Next
             End If
             If rem_t_startwith.Text <> "" Then
-                NTakeList = rem_t_startwith.Text.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
+                NTakeList = rem_t_startwith.Text.Split(delimeter, StringSplitOptions.RemoveEmptyEntries)
                 For Each x In NTakeList
                     frmMain.RstrStart.Add(x)
                 Next
             End If
             If rem_t_endwith.Text <> "" Then
-                NTakeList = rem_t_endwith.Text.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
+                NTakeList = rem_t_endwith.Text.Split(delimeter, StringSplitOptions.RemoveEmptyEntries)
                 For Each x In NTakeList
                     frmMain.RstrEnd.Add(x)
                 Next
             End If
             If rem_t_digitnumber.Text <> "" Then
-                NTakeList = rem_t_digitnumber.Text.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
+                NTakeList = rem_t_digitnumber.Text.Split(delimeter, StringSplitOptions.RemoveEmptyEntries)
                 For Each x In NTakeList
                     frmMain.RstrDigit.Add(x)
                 Next

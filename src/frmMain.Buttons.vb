@@ -161,11 +161,11 @@ Partial Public Class frmMain
 
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs)
         ShowRegistrationForm(BuyForm)
-        CheckRegistered()
+        CheckResitered()
     End Sub
     Private Sub mnuRegister_Click(sender As Object, e As EventArgs) Handles mnuRegister.Click
         ShowRegistrationForm(BuyForm)
-        CheckRegistered()
+        CheckResitered()
     End Sub
     Private Sub btnTheme_Click(sender As Object, e As EventArgs)
         ' Color is preset to the current back colour, so cancelling the dialog reapplies the same
@@ -443,7 +443,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub tlsActivate_Click(sender As Object, e As EventArgs) Handles tlsActivate.Click
         ShowRegistrationForm(BuyForm)
-        CheckRegistered()
+        CheckResitered()
     End Sub
     Private Sub tlsExtract_Click(sender As Object, e As EventArgs) Handles tlsExtract.Click
         totalFiles = lstFiles.Items.Count
@@ -552,8 +552,8 @@ Partial Public Class frmMain
         Else
             Try
                 ' Rows are buffered and added to the control 100 at a time. bufferedRows is the
-                ' position within the buffer and filteredRow is the running row number. Rows after the
-                ' last full batch stay in iList until flushFilteredEmails flushes them.
+                ' position within the buffer and filteredRow is the running row number. Rows after
+                ' the last full batch stay in iList until flushFilteredEmails flushes them.
                 iList.Add(New ListViewItem(filteredRow + 1))
                 iList.Item(bufferedRows).SubItems.Add(email)
                 bufferedRows += 1
@@ -574,7 +574,8 @@ Partial Public Class frmMain
     End Sub
     Private Sub addFilteredEmail()
         Application.DoEvents()
-        ' Same rule as addCollectedEmail: itemsCount must match the row count, and emails(a) must exist.
+        ' Same rule as addCollectedEmail: itemsCount must match the row count, and emails(a) must
+        ' exist.
         lstEmailList.Items.Add(itemsCount + 1)
         lstEmailList.Items.Item(itemsCount).SubItems.Add(emails(a))
         lstEmailList.Items(itemsCount).EnsureVisible()

@@ -405,33 +405,33 @@ NextContainNot:
     End Sub
     Private Sub save_csv()
         lstList.Invoke(New MethodInvoker(AddressOf hideProcessingForm))
-        Dim saveDialog As New SaveFileDialog
+        Dim txtSaveDilog As New SaveFileDialog
         ' The first filter entry is the type the dialog selects by default, so its order follows
         ' the format chosen in frmSave.
         If frmSave.csv Then
-            saveDialog.Filter = "Excel Document(*.csv)|*.csv|Text Document (*.txt)|*.txt"
+            txtSaveDilog.Filter = "Excel Document(*.csv)|*.csv|Text Document (*.txt)|*.txt"
         ElseIf frmSave.txt Then
-            saveDialog.Filter = "Text Document (*.txt)|*.txt|Excel Document(*.csv)|*.csv"
+            txtSaveDilog.Filter = "Text Document (*.txt)|*.txt|Excel Document(*.csv)|*.csv"
 
         Else
-            saveDialog.Filter = "Excel Document(*.csv)|*.csv|Text Document (*.txt)|*.txt"
+            txtSaveDilog.Filter = "Excel Document(*.csv)|*.csv|Text Document (*.txt)|*.txt"
 
         End If
         item_count = 0
         stopPro = False
 
-        Dim result As DialogResult = saveDialog.ShowDialog
+        Dim result As DialogResult = txtSaveDilog.ShowDialog
         If result = DialogResult.OK Then
             lstList.Invoke(New MethodInvoker(AddressOf showProcessingOnTop))
             ReDim emails(0 To lstList.Items.Count - 1)
-            Dim tempfilename As String = saveDialog.FileName
+            Dim tempfilename As String = txtSaveDilog.FileName
             ' Opens in append mode: choosing an existing file adds the rows after its current
             ' contents.
             sw = My.Computer.FileSystem.OpenTextFileWriter(tempfilename, True)
 
             stb = New System.Text.StringBuilder
-            ' Without file names, each line is "index , address". With them, writeRowWithFile adds the
-            ' file column when the row has one.
+            ' Without file names, each line is "index , address". With them, writeRowWithFile adds
+            ' the file column when the row has one.
             If frmSave.fileName = False Then
                 For item_count = 0 To lstList.Items.Count - 1
                     lstList.Invoke(New MethodInvoker(AddressOf notFileName))
@@ -473,16 +473,16 @@ NextContainNot:
         End If
     End Sub
     Private Sub save_txtNewLine()
-        Dim saveDialog As New SaveFileDialog
+        Dim txtSaveDilog As New SaveFileDialog
         lstList.Invoke(New MethodInvoker(AddressOf hideProcessingForm))
-        saveDialog.Filter = "Text Document (*.txt)|*.txt"
+        txtSaveDilog.Filter = "Text Document (*.txt)|*.txt"
 
 
-        Dim result As DialogResult = saveDialog.ShowDialog
+        Dim result As DialogResult = txtSaveDilog.ShowDialog
         If result = DialogResult.OK Then
             lstList.Invoke(New MethodInvoker(AddressOf showProcessingOnTop))
             ReDim emails(0 To lstList.Items.Count - 1)
-            Dim tempfilename As String = saveDialog.FileName
+            Dim tempfilename As String = txtSaveDilog.FileName
             sw = My.Computer.FileSystem.OpenTextFileWriter(tempfilename, True)
 
 

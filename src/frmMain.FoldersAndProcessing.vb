@@ -98,7 +98,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdRemoveSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RemoveSelectedFromList()
+        RemoveSeletedFromList()
 
     End Sub
 
@@ -107,14 +107,14 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRemove.Click
-        RemoveSelectedFromList()
+        RemoveSeletedFromList()
     End Sub
 
     Private Sub mnuEmpty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEmpty.Click
         RemoveAllFilesFromList()
     End Sub
 
-    Private Sub RemoveSelectedFromList()
+    Private Sub RemoveSeletedFromList()
         stopPro = False
         If lstFiles.Items.Count = 0 Then
             MsgBox("File list is Empty!", MsgBoxStyle.Information, "Remove Files Info!")
@@ -250,7 +250,7 @@ Partial Public Class frmMain
         CountOfNumber = 0
         CountOfEmail = 0
         FileToProcess = ""
-        FileExtension = ""
+        FileExtenstion = ""
         NumOfRow = 0
         allEmailCount = 0
         AlldupEmailsCount = 0
@@ -305,7 +305,7 @@ Partial Public Class frmMain
             ' Keeps only the dot plus two letters of the extension, so ".docx" and ".doc" both
             ' become ".do", ".pdf" becomes ".pd" and ".txt" becomes ".tx". The prefix test below
             ' is made on this value.
-            FileExtension = Mid(Path.GetExtension(FileToProcess), 1, 3).ToLower
+            FileExtenstion = Mid(Path.GetExtension(FileToProcess), 1, 3).ToLower
             G_Lvi = fLvi
             fullExtension = Path.GetExtension(FileToProcess).ToLower
             fileCounter = G_Lvi.Index
@@ -331,7 +331,7 @@ Partial Public Class frmMain
             ' Word, RTF, Excel, PowerPoint, ".pu" and PDF prefixes go to the background worker.
             ' Every other extension is read as plain text, and a load failure marks the row as
             ' unsupported or corrupt.
-            If FileExtension <> ".do" And FileExtension <> ".rt" And FileExtension <> ".xl" And FileExtension <> ".pp" And FileExtension <> ".pu" And FileExtension <> ".pd" Then
+            If FileExtenstion <> ".do" And FileExtenstion <> ".rt" And FileExtenstion <> ".xl" And FileExtenstion <> ".pp" And FileExtenstion <> ".pu" And FileExtenstion <> ".pd" Then
                 txtTemp.Text = ""
                 Try
                     If Me.DetectEncoding(FileToProcess) = "Unicode" Then
@@ -414,12 +414,12 @@ Partial Public Class frmMain
                     selectTabsPage(TabControl2, 0)
                     ' The worker thread reads matches from this shared field, so it must be set
                     ' before the thread starts.
-                    foundMatches = matchsEmails
+                    matchs = matchsEmails
                     Dim thread_Email As New System.Threading.Thread(AddressOf addItem)
                     thread_Email.Start(lstEmailList)
                     ' On the window's thread this waits with DoEvents so the form keeps repainting;
                     ' the worker's thread joins, as only the window's thread may pump its messages.
-                    ' The email thread always ends before foundMatches is overwritten with the phone
+                    ' The email thread always ends before matchs is overwritten with the phone
                     ' matches.
                     While thread_Email.IsAlive
                         If InvokeRequired Then thread_Email.Join() Else Application.DoEvents()
@@ -459,7 +459,7 @@ Partial Public Class frmMain
                 Exit Sub
             End If
 
-            foundMatches = _matchslp
+            matchs = _matchslp
             selectTabsPage(TabControl2, 1)
 
             Dim thread_Number As New System.Threading.Thread(AddressOf addItem)

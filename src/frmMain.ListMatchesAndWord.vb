@@ -59,7 +59,7 @@ Partial Public Class frmMain
         Dim tmp As New List(Of ListViewItem)
         Dim lviCount As Integer = 0
         Dim FileCount As Integer = 0
-        For zCount As Integer = FileCount To foundMatches.Count - 1
+        For zCount As Integer = FileCount To matchs.Count - 1
             ' stopPro is checked before each match; an early exit still flushes and reports the
             ' items gathered so far.
             If stopPro Then Exit For
@@ -72,19 +72,19 @@ Partial Public Class frmMain
                     CountOfEmail += 1
                 End If
                 If lstGetitems.Name = "lstPhoneList" Then
-                    AllNumbersList.Add(foundMatches(zCount).Value)
+                    AllNumbersList.Add(matchs(zCount).Value)
                     Allnumbers_perFile += 1
                     ' The dictionary key is the match text and the value is the file it was first
                     ' seen in.
-                    If UniqueNumbersList.ContainsKey(foundMatches(zCount).Value) = False Then
-                        UniqueNumbersList.Add(foundMatches(zCount).Value, Path.GetFileName(FileToProcess))
+                    If UniqueNumbersList.ContainsKey(matchs(zCount).Value) = False Then
+                        UniqueNumbersList.Add(matchs(zCount).Value, Path.GetFileName(FileToProcess))
                     End If
                     tmp.Add(New ListViewItem(CountOfNumber))
                 Else
-                    AllEmailLst.Add(foundMatches(zCount).Value)
+                    AllEmailLst.Add(matchs(zCount).Value)
                     AllEmails_perFile += 1
-                    If AllUniqueEmailLst.ContainsKey(foundMatches(zCount).Value) = False Then
-                        AllUniqueEmailLst.Add(foundMatches(zCount).Value, Path.GetFileName(FileToProcess))
+                    If AllUniqueEmailLst.ContainsKey(matchs(zCount).Value) = False Then
+                        AllUniqueEmailLst.Add(matchs(zCount).Value, Path.GetFileName(FileToProcess))
                         uniqueEmails_perFile += 1
                     Else
                         dupEmails_perFile += 1
@@ -93,7 +93,7 @@ Partial Public Class frmMain
                     tmp.Add(New ListViewItem(CountOfEmail))
                 End If
                 Try
-                    tmp.Item(lviCount).SubItems.Add(foundMatches(zCount).Value)
+                    tmp.Item(lviCount).SubItems.Add(matchs(zCount).Value)
                     tmp.Item(lviCount).SubItems.Add(Path.GetFileName(FileToProcess))
                     lviCount += 1
                 Catch ex As Exception
@@ -107,15 +107,15 @@ Partial Public Class frmMain
                 End If
             Else
                 If lstGetitems.Name = "lstPhoneList" Then
-                    AllNumbersList.Add(foundMatches(zCount).Value)
+                    AllNumbersList.Add(matchs(zCount).Value)
                     Allnumbers_perFile += 1
 
 
-                    If UniqueNumbersList.ContainsKey(foundMatches(zCount).Value) = False Then
-                        UniqueNumbersList.Add(foundMatches(zCount).Value, Path.GetFileName(FileToProcess))
+                    If UniqueNumbersList.ContainsKey(matchs(zCount).Value) = False Then
+                        UniqueNumbersList.Add(matchs(zCount).Value, Path.GetFileName(FileToProcess))
                         CountOfNumber += 1
                         tmp.Add(New ListViewItem(CountOfNumber))
-                        tmp.Item(lviCount).SubItems.Add(foundMatches(zCount).Value)
+                        tmp.Item(lviCount).SubItems.Add(matchs(zCount).Value)
                         tmp.Item(lviCount).SubItems.Add(Path.GetFileName(FileToProcess))
                         lviCount += 1
                         NumbersCount_perFile += 1
@@ -123,14 +123,14 @@ Partial Public Class frmMain
                         dupNumbersCount_perFile += 1
                     End If
                 Else
-                    AllEmailLst.Add(foundMatches(zCount).Value)
+                    AllEmailLst.Add(matchs(zCount).Value)
                     AllEmails_perFile += 1
 
-                    If AllUniqueEmailLst.ContainsKey(foundMatches(zCount).Value) = False Then
-                        AllUniqueEmailLst.Add(foundMatches(zCount).Value, Path.GetFileName(FileToProcess))
+                    If AllUniqueEmailLst.ContainsKey(matchs(zCount).Value) = False Then
+                        AllUniqueEmailLst.Add(matchs(zCount).Value, Path.GetFileName(FileToProcess))
                         CountOfEmail += 1
                         tmp.Add(New ListViewItem(CountOfEmail))
-                        tmp.Item(lviCount).SubItems.Add(foundMatches(zCount).Value)
+                        tmp.Item(lviCount).SubItems.Add(matchs(zCount).Value)
                         tmp.Item(lviCount).SubItems.Add(Path.GetFileName(FileToProcess))
                         lviCount += 1
                         uniqueEmails_perFile += 1
@@ -179,17 +179,17 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub startAnalyzingFiles()
-        ' FileExtension is compared as a dot plus two letters, so one branch covers several full
+        ' FileExtenstion is compared as a dot plus two letters, so one branch covers several full
         ' extensions; any other value leaves the file unprocessed.
-        If FileExtension = ".do" Or FileExtension = ".rt" Then
+        If FileExtenstion = ".do" Or FileExtenstion = ".rt" Then
             openWordFiles()
-        ElseIf FileExtension = ".xl" Then
+        ElseIf FileExtenstion = ".xl" Then
             openExcelFiles()
-        ElseIf FileExtension = ".pd" Then
+        ElseIf FileExtenstion = ".pd" Then
             openAndCountPdfFiles()
-        ElseIf FileExtension = ".pp" Then
+        ElseIf FileExtenstion = ".pp" Then
             openPowerPointFiles()
-        ElseIf FileExtension = ".pu" Then
+        ElseIf FileExtenstion = ".pu" Then
             openAndCountPublisherFiles()
         End If
     End Sub

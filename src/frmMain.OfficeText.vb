@@ -9,9 +9,9 @@ Partial Public Class frmMain
 
 #Region "Extract Files"
     ''' <summary>
-    ''' All text of the open document is gathered into gatheredText and passed to extractEmails once: the
-    ''' main text, then each ticked part. Each part is prefixed with a space so it cannot run into
-    ''' the text before it.
+    ''' All text of the open document is gathered into gatheredText and passed to extractEmails
+    ''' once: the main text, then each ticked part. Each part is prefixed with a space so it cannot
+    ''' run into the text before it.
     ''' </summary>
     Private Sub countWordFiles()
         With oWord.ActiveDocument

@@ -5,7 +5,8 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' All text on one slide is gathered into gatheredText and passed to extractEmails once per slide.
+    ''' All text on one slide is gathered into gatheredText and passed to extractEmails once per
+    ''' slide.
     ''' </summary>
     Private Sub countPowerPointFiles(ByRef oSlide As Object)
         ' A shape or cell whose properties cannot be read is skipped instead of aborting the
@@ -303,7 +304,7 @@ Partial Public Class frmMain
 
         mnuDeactivate.Visible = GlobalVariables.IsRegistered
         cmbLoadOnly.SelectedIndex = 0
-        CheckRegistered()
+        CheckResitered()
         lblTotalNumbers.Text = 0
         lblUniqueEmails.Text = 0
         lblTotalEmails.Text = 0
@@ -318,7 +319,7 @@ Partial Public Class frmMain
         propInfo.SetValue(lstEmailList, True, Nothing)
     End Sub
 
-    Private Sub CheckRegistered()
+    Private Sub CheckResitered()
         ' Unregistered users keep the designer visibility of the buy and activate controls.
         If GlobalVariables.IsRegistered = True Then
             mnuRegister.Visible = False

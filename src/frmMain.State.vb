@@ -23,7 +23,7 @@ Partial Public Class frmMain
     Dim dupEmails_perFile As Long = 0
     Dim AllEmails_perFile As Object = 0
     Dim FileToProcess As String = ""
-    Dim FileExtension As String = ""
+    Dim FileExtenstion As String = ""
     Dim statusCurrent As String = "Loading Files..."
     Dim oneFile As Boolean = False
     Dim fileCounter As Int32 = 1

@@ -76,7 +76,7 @@ Partial Public Class frmMain
     ''' A MatchCollection is filled lazily: reading Count or the last item runs the regular
     ''' expression over the whole input.
     ''' </summary>
-    Dim foundMatches As MatchCollection
+    Dim matchs As MatchCollection
 
     ''' <summary>
     ''' An array declared without bounds is Nothing until ReDim or assignment; UBound or Length on
